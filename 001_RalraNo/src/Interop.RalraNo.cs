@@ -10,6 +10,502 @@ namespace RalraNo
     public interface _DSpreadSheet
     {
         
+        [DispId(1)]
+        RalraNo.ActionConstants Action { get; set; }
+        
+        [DispId(2)]
+        RalraNo.CellTypeConstants CellType { get; set; }
+        
+        [DispId(3)]
+        System.Int32 Col { get; set; }
+        
+        [DispId(37)]
+        bool DAutoFill { get; set; }
+        
+        [DispId(38)]
+        bool DAutoHeadings { get; set; }
+        
+        [DispId(39)]
+        bool DAutoSave { get; set; }
+        
+        [DispId(40)]
+        RalraNo.DAutoSizeColsConstants DAutoSizeCols { get; set; }
+        
+        [DispId(41)]
+        System.Int32 DestCol { get; set; }
+        
+        [DispId(42)]
+        System.Int32 DestRow { get; set; }
+        
+        [DispId(43)]
+        bool DInformActiveRowChange { get; set; }
+        
+        [DispId(44)]
+        bool DisplayColHeaders { get; set; }
+        
+        [DispId(45)]
+        bool DisplayRowHeaders { get; set; }
+        
+        [DispId(46)]
+        RalraNo.EditEnterActionConstants EditEnterAction { get; set; }
+        
+        [DispId(47)]
+        bool EditMode { get; set; }
+        
+        [DispId(48)]
+        bool EditModePermanent { get; set; }
+        
+        [DispId(49)]
+        bool EditModeReplace { get; set; }
+        
+        [DispId(50)]
+        System.Int16 FileNum { get; set; }
+        
+        [DispId(51)]
+        System.Int16 FloatDefCurrencyChar { get; set; }
+        
+        [DispId(52)]
+        System.Int16 FloatDefDecimalChar { get; set; }
+        
+        [DispId(53)]
+        System.Int16 FloatDefSepChar { get; set; }
+        
+        [DispId(54)]
+        string Formula { get; set; }
+        
+        [DispId(55)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        uint GrayAreaBackColor { get; set; }
+        
+        [DispId(56)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        uint GridColor { get; set; }
+        
+        [DispId(57)]
+        bool GridShowHoriz { get; set; }
+        
+        [DispId(58)]
+        bool GridShowVert { get; set; }
+        
+        [DispId(59)]
+        bool GridSolid { get; set; }
+        
+        [DispId(60)]
+        System.Int32 hDCPrinter { get; set; }
+        
+        [DispId(61)]
+        System.Int16 InterfaceDesigner { get; set; }
+        
+        [DispId(62)]
+        bool IsBlockSelected { get; set; }
+        
+        [DispId(63)]
+        System.Int32 LeftCol { get; set; }
+        
+        [DispId(64)]
+        bool Lock { get; set; }
+        
+        [DispId(65)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        uint LockBackColor { get; set; }
+        
+        [DispId(66)]
+        [ComAliasName("stdole.OLE_COLOR")]
+        uint LockForeColor { get; set; }
+        
+        [DispId(67)]
+        System.Int32 MaxCols { get; set; }
+        
+        [DispId(68)]
+        System.Int32 MaxRows { get; set; }
+        
+        [DispId(69)]
+        double MaxTextCellHeight { get; set; }
+        
+        [DispId(70)]
+        double MaxTextCellWidth { get; set; }
+        
+        [DispId(71)]
+        bool MoveActiveOnFocus { get; set; }
+        
+        [DispId(72)]
+        System.Int32 MultiSelCount { get; set; }
+        
+        [DispId(73)]
+        System.Int32 MultiSelIndex { get; set; }
+        
+        [DispId(74)]
+        bool NoBeep { get; set; }
+        
+        [DispId(75)]
+        bool NoBorder { get; set; }
+        
+        [DispId(76)]
+        RalraNo.OperationModeConstants OperationMode { get; set; }
+        
+        [DispId(77)]
+        RalraNo.PositionConstants Position { get; set; }
+        
+        [DispId(78)]
+        string PrintAbortMsg { get; set; }
+        
+        [DispId(79)]
+        bool PrintBorder { get; set; }
+        
+        [DispId(80)]
+        bool PrintColHeaders { get; set; }
+        
+        [DispId(81)]
+        bool PrintColor { get; set; }
+        
+        [DispId(82)]
+        string PrintFooter { get; set; }
+        
+        [DispId(83)]
+        bool PrintGrid { get; set; }
+        
+        [DispId(84)]
+        string PrintHeader { get; set; }
+        
+        [DispId(85)]
+        string PrintJobName { get; set; }
+        
+        [DispId(86)]
+        System.Int32 PrintMarginBottom { get; set; }
+        
+        [DispId(87)]
+        System.Int32 PrintMarginLeft { get; set; }
+        
+        [DispId(88)]
+        System.Int32 PrintMarginRight { get; set; }
+        
+        [DispId(89)]
+        System.Int32 PrintMarginTop { get; set; }
+        
+        [DispId(90)]
+        System.Int16 PrintPageEnd { get; set; }
+        
+        [DispId(91)]
+        System.Int16 PrintPageStart { get; set; }
+        
+        [DispId(92)]
+        bool PrintRowHeaders { get; set; }
+        
+        [DispId(93)]
+        bool PrintShadows { get; set; }
+        
+        [DispId(94)]
+        RalraNo.PrintTypeConstants PrintType { get; set; }
+        
+        [DispId(95)]
+        bool PrintUseDataMax { get; set; }
+        
+        [DispId(96)]
+        bool ProcessTab { get; set; }
+        
+        [DispId(97)]
+        bool Protect { get; set; }
+        
+        [DispId(98)]
+        bool ReDraw { get; set; }
+        
+        [DispId(99)]
+        bool RestrictCols { get; set; }
+        
+        [DispId(100)]
+        bool RestrictRows { get; set; }
+        
+        [DispId(101)]
+        bool RetainSelBlock { get; set; }
+        
+        [DispId(102)]
+        System.Int32 Row { get; set; }
+        
+        [DispId(103)]
+        System.Int32 Row2 { get; set; }
+        
+        [DispId(104)]
+        RalraNo.HeaderDisplayConstants RowHeaderDisplay { get; set; }
+        
+        [DispId(105)]
+        bool RowHidden { get; set; }
+        
+        [DispId(106)]
+        bool RowPageBreak { get; set; }
+        
+        [DispId(107)]
+        System.Int32 RowsFrozen { get; set; }
+        
+        [DispId(108)]
+        bool ScrollBarExtMode { get; set; }
+        
+        [DispId(109)]
+        bool ScrollBarMaxAlign { get; set; }
+        
+        [DispId(110)]
+        RalraNo.ScrollBarsConstants ScrollBars { get; set; }
+        
+        [DispId(111)]
+        bool ScrollBarShowMax { get; set; }
+        
+        [DispId(112)]
+        System.Int32 SelBlockCol { get; set; }
+        
+        [DispId(113)]
+        System.Int32 SelBlockCol2 { get; set; }
+        
+        [DispId(114)]
+        System.Int32 SelBlockRow { get; set; }
+        
+        [DispId(115)]
+        System.Int32 SelBlockRow2 { get; set; }
+        
+        [DispId(116)]
+        string Text { get; set; }
+        
+        [DispId(117)]
+        string TypeButtonText { get; set; }
+        
+        [DispId(118)]
+        RalraNo.TypeButtonTypeConstants TypeButtonType { get; set; }
+        
+        [DispId(152)]
+        string TypeDateMax { get; set; }
+        
+        [DispId(153)]
+        string TypeDateMin { get; set; }
+        
+        [DispId(154)]
+        System.Int16 TypeDateSeparator { get; set; }
+        
+        [DispId(155)]
+        RalraNo.TypeEditCharCaseConstants TypeEditCharCase { get; set; }
+        
+        [DispId(156)]
+        RalraNo.TypeEditCharSetConstants TypeEditCharSet { get; set; }
+        
+        [DispId(157)]
+        System.Int32 TypeEditLen { get; set; }
+        
+        [DispId(158)]
+        bool TypeEditMultiLine { get; set; }
+        
+        [DispId(159)]
+        bool TypeEditPassword { get; set; }
+        
+        [DispId(160)]
+        System.Int16 TypeFloatCurrencyChar { get; set; }
+        
+        [DispId(161)]
+        System.Int16 TypeFloatDecimalChar { get; set; }
+        
+        [DispId(162)]
+        System.Int16 TypeFloatDecimalPlaces { get; set; }
+        
+        [DispId(163)]
+        double TypeFloatMax { get; set; }
+        
+        [DispId(164)]
+        double TypeFloatMin { get; set; }
+        
+        [DispId(165)]
+        bool TypeFloatMoney { get; set; }
+        
+        [DispId(166)]
+        bool TypeFloatSeparator { get; set; }
+        
+        [DispId(167)]
+        System.Int16 TypeFloatSepChar { get; set; }
+        
+        [DispId(168)]
+        RalraNo.TypeHAlignConstants TypeHAlign { get; set; }
+        
+        [DispId(169)]
+        System.Int32 TypeIntegerMax { get; set; }
+        
+        [DispId(170)]
+        System.Int32 TypeIntegerMin { get; set; }
+        
+        [DispId(171)]
+        System.Int32 TypeIntegerSpinInc { get; set; }
+        
+        [DispId(172)]
+        bool TypeIntegerSpinWrap { get; set; }
+        
+        [DispId(173)]
+        System.Int32 TypeOwnerDrawStyle { get; set; }
+        
+        [DispId(174)]
+        string TypePicDefaultText { get; set; }
+        
+        [DispId(175)]
+        string TypePicMask { get; set; }
+        
+        [DispId(176)]
+        bool TypePictCenter { get; set; }
+        
+        [DispId(177)]
+        bool TypePictMaintainScale { get; set; }
+        
+        [DispId(178)]
+        stdole.StdPicture TypePictPicture { get; set; }
+        
+        [DispId(179)]
+        bool TypePictStretch { get; set; }
+        
+        [DispId(180)]
+        bool TypeSpin { get; set; }
+        
+        [DispId(181)]
+        RalraNo.TypeTextAlignVertConstants TypeTextAlignVert { get; set; }
+        
+        [DispId(182)]
+        bool TypeTextPrefix { get; set; }
+        
+        [DispId(183)]
+        bool TypeTextShadow { get; set; }
+        
+        [DispId(184)]
+        bool TypeTextShadowIn { get; set; }
+        
+        [DispId(185)]
+        bool TypeTextWordWrap { get; set; }
+        
+        [DispId(186)]
+        RalraNo.TypeTime24HourConstants TypeTime24Hour { get; set; }
+        
+        [DispId(187)]
+        string TypeTimeMax { get; set; }
+        
+        [DispId(188)]
+        string TypeTimeMin { get; set; }
+        
+        [DispId(189)]
+        bool TypeTimeSeconds { get; set; }
+        
+        [DispId(190)]
+        System.Int16 TypeTimeSeparator { get; set; }
+        
+        [DispId(191)]
+        RalraNo.UnitTypeConstants UnitType { get; set; }
+        
+        [DispId(192)]
+        RalraNo.UserResizeConstants UserResize { get; set; }
+        
+        [DispId(193)]
+        RalraNo.UserResizeConstants2 UserResizeCol { get; set; }
+        
+        [DispId(194)]
+        RalraNo.UserResizeConstants2 UserResizeRow { get; set; }
+        
+        [DispId(195)]
+        string Value { get; set; }
+        
+        [DispId(196)]
+        System.Int32 VirtualCurRowCount { get; set; }
+        
+        [DispId(197)]
+        System.Int32 VirtualCurTop { get; set; }
+        
+        [DispId(198)]
+        System.Int32 VirtualMaxRows { get; set; }
+        
+        [DispId(199)]
+        bool VirtualMode { get; set; }
+        
+        [DispId(200)]
+        System.Int32 VirtualOverlap { get; set; }
+        
+        [DispId(201)]
+        System.Int32 VirtualRows { get; set; }
+        
+        [DispId(202)]
+        bool VirtualScrollBuffer { get; set; }
+        
+        [DispId(203)]
+        System.Int32 VisibleCols { get; set; }
+        
+        [DispId(204)]
+        System.Int32 VisibleRows { get; set; }
+        
+        [DispId(205)]
+        bool VScrollSpecial { get; set; }
+        
+        [DispId(206)]
+        System.Int16 VScrollSpecialType { get; set; }
+        
+        [DispId(207)]
+        bool FontBold { get; set; }
+        
+        [DispId(208)]
+        bool FontItalic { get; set; }
+        
+        [DispId(209)]
+        string FontName { get; set; }
+        
+        [DispId(210)]
+        float FontSize { get; set; }
+        
+        [DispId(211)]
+        bool FontStrikethru { get; set; }
+        
+        [DispId(212)]
+        bool FontUnderline { get; set; }
+        
+        [DispId(213)]
+        stdole.StdPicture CursorIcon { get; set; }
+        
+        [DispId(214)]
+        RalraNo.PrintOrientationConstants PrintOrientation { get; set; }
+        
+        [DispId(215)]
+        RalraNo.BackColorStyleConstants BackColorStyle { get; set; }
+        
+        [DispId(216)]
+        bool FormulaSync { get; set; }
+        
+        [DispId(272)]
+        RalraNo.TypeCheckTypeConstants TypeCheckType { get; set; }
+        
+        [DispId(273)]
+        RalraNo.AppearanceConstants Appearance { get; set; }
+        
+        [DispId(274)]
+        System.Int16 TypeComboBoxMaxDrop { get; set; }
+        
+        [DispId(275)]
+        System.Int16 TypeMaxEditLen { get; set; }
+        
+        [DispId(276)]
+        System.Int16 TypeComboBoxWidth { get; set; }
+        
+        [DispId(277)]
+        RalraNo.TextTipConstants TextTip { get; set; }
+        
+        [DispId(278)]
+        System.Int32 TextTipDelay { get; set; }
+        
+        [DispId(279)]
+        RalraNo.ScrollBarTrackConstants ScrollBarTrack { get; set; }
+        
+        [DispId(280)]
+        RalraNo.TypeVAlignConstants TypeVAlign { get; set; }
+        
+        [DispId(281)]
+        System.Int16 ClipboardOptions { get; set; }
+        
+        [DispId(282)]
+        bool PrintSmartPrint { get; set; }
+        
+        [DispId(283)]
+        RalraNo.PrintPageOrderConstants PrintPageOrder { get; set; }
+        
+        [DispId(217)]
+        double get_ColWidth(System.Int32 lCol);
+        
+        [DispId(217)]
+        void set_ColWidth(System.Int32 lCol, double p1);
+        
         [DispId(218)]
         double get_MaxTextColWidth(System.Int32 lCol);
         

@@ -317,7 +317,7 @@ Partial Class frmMain
         Me.AxvaAllJobQueue.Dock = System.Windows.Forms.DockStyle.Fill
         Me.AxvaAllJobQueue.Location = New System.Drawing.Point(0, 0)
         Me.AxvaAllJobQueue.Name = "AxvaAllJobQueue"
-        Me.AxvaAllJobQueue.OcxState = CType(resources.GetObject("AxvaAllJobQueue.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.AxvaAllJobQueue.OcxState = CType(resources.GetObject("AxvaAllJobQueue.OcxState"), AxRalraNo.AxvaSpread.State)
         Me.AxvaAllJobQueue.Size = New System.Drawing.Size(1096, 417)
         Me.AxvaAllJobQueue.TabIndex = 1
         '
@@ -336,7 +336,7 @@ Partial Class frmMain
         Me.axvaJobQueue.Dock = System.Windows.Forms.DockStyle.Fill
         Me.axvaJobQueue.Location = New System.Drawing.Point(0, 0)
         Me.axvaJobQueue.Name = "axvaJobQueue"
-        Me.axvaJobQueue.OcxState = CType(resources.GetObject("axvaJobQueue.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.axvaJobQueue.OcxState = CType(resources.GetObject("axvaJobQueue.OcxState"), AxRalraNo.AxvaSpread.State)
         Me.axvaJobQueue.Size = New System.Drawing.Size(1096, 417)
         Me.axvaJobQueue.TabIndex = 0
         '
@@ -754,7 +754,7 @@ Partial Class frmMain
         Me.AxvaOutgoingMessageQueue.Dock = System.Windows.Forms.DockStyle.Fill
         Me.AxvaOutgoingMessageQueue.Location = New System.Drawing.Point(0, 0)
         Me.AxvaOutgoingMessageQueue.Name = "AxvaOutgoingMessageQueue"
-        Me.AxvaOutgoingMessageQueue.OcxState = CType(resources.GetObject("AxvaOutgoingMessageQueue.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.AxvaOutgoingMessageQueue.OcxState = CType(resources.GetObject("AxvaOutgoingMessageQueue.OcxState"), AxRalraNo.AxvaSpread.State)
         Me.AxvaOutgoingMessageQueue.Size = New System.Drawing.Size(1096, 417)
         Me.AxvaOutgoingMessageQueue.TabIndex = 0
         '
@@ -835,7 +835,7 @@ Partial Class frmMain
         Me.AxvaLiveMessages.Dock = System.Windows.Forms.DockStyle.Fill
         Me.AxvaLiveMessages.Location = New System.Drawing.Point(0, 0)
         Me.AxvaLiveMessages.Name = "AxvaLiveMessages"
-        Me.AxvaLiveMessages.OcxState = CType(resources.GetObject("AxvaLiveMessages.OcxState"), System.Windows.Forms.AxHost.State)
+        Me.AxvaLiveMessages.OcxState = CType(resources.GetObject("AxvaLiveMessages.OcxState"), AxRalraNo.AxvaSpread.State)
         Me.AxvaLiveMessages.Size = New System.Drawing.Size(1096, 417)
         Me.AxvaLiveMessages.TabIndex = 0
         '

@@ -680,6 +680,7 @@ Alljobsbit1:
         Else
             InputText.Text = ""
         End If
+        DisplayText(t)
 
         ' Shorter lines are dropped, including the empty piece left between a CR and the LF that
         ' follows it.
@@ -845,6 +846,7 @@ Alljobsbit1:
             ' Runs on every tick while the stream cannot be read. Each time this branch is taken,
             ' another Null line is queued, to be sent every 10 seconds after an offset of 4.
             If Not ClientTCP.Stream.CanRead() Then
+                MarkAsDisconnected()
                 Try
                     ' Matches the size of marData, the buffer that BeginReceive fills.
                     ClientTCP.ReceiveBufferSize = 1024 'Global + set at compile time
@@ -939,7 +941,7 @@ Alljobsbit1:
         ' Fixed-width record: liters 6, odometer 7, price per liter 5 and total 8 characters, then
         ' one payment character, 27 in all. Each field is space-padded and then cut, so "45.2"
         ' becomes "45.2  " and longer input is truncated.
-        MessageLine = MessageLib.GenerateMessageLine(myCall, ToCall, APRSlib2.MessageType.Fuel, myCall, ToCall, Mid$(TextBox2.Text + "      ", 1, 6) + Mid$(TextBox3.Text + "       ", 1, 7) + Mid$(TextBox4.Text + "     ", 1, 5) + Mid$(TextBox5.Text + "        ", 1, 8) + Chr(ListBox2.SelectedIndex + 33), 0)
+        MessageLine = MessageLib.GenerateMessageLine(myCall, ToCall, APRSlib2.MessageType.FuelPurchase, myCall, ToCall, Mid$(TextBox2.Text + "      ", 1, 6) + Mid$(TextBox3.Text + "       ", 1, 7) + Mid$(TextBox4.Text + "     ", 1, 5) + Mid$(TextBox5.Text + "        ", 1, 8) + Chr(ListBox2.SelectedIndex + 33), 0)
 
         AddMessageQueue(MessageLine, 60, 2)
         MsgBox("Done")
@@ -1068,13 +1070,22 @@ Alljobsbit1:
         End SyncLock
     End Sub
 
+    'Pages that TabPageDisplay has removed, by name, so that it can add them back
+    Dim HiddenTabPages As New Hashtable
+
     'Hide away upto an entire TabPage Dynamically
     Private Sub TabPageDisplay(ByVal PageName As String, ByVal Status As Integer)
         Dim TabPage As System.Windows.Forms.TabPage
+        If Status <> 0 AndAlso HiddenTabPages.ContainsKey(PageName) Then
+            Me.TabControl1.TabPages.Add(HiddenTabPages(PageName))
+            HiddenTabPages.Remove(PageName)
+            Exit Sub
+        End If
         For Each TabPage In Me.TabControl1.TabPages
             If TabPage.Name = PageName Then
                 If Status = 0 Then
                     Me.TabControl1.TabPages.Remove(TabPage)
+                    HiddenTabPages(PageName) = TabPage
                 Else
                     Me.TabControl1.TabPages.Add(TabPage)
                 End If
