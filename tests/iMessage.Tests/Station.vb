@@ -213,6 +213,10 @@ Public Class Station
         Next
         Application.DoEvents()
         StopServer()
-        If SavedCallsign <> "" Then SaveSetting("iMessage", "User", "Callsign", SavedCallsign)
+        If SavedCallsign <> "" Then
+            SaveSetting("iMessage", "User", "Callsign", SavedCallsign)
+        ElseIf GetSetting("iMessage", "User", "Callsign") <> "" Then
+            DeleteSetting("iMessage", "User", "Callsign")
+        End If
     End Sub
 End Class
