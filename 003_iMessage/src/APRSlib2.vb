@@ -130,7 +130,7 @@ Public Class APRSlib2
     Private Function DecodePosition(ByVal body As String) As Boolean
         Dim alt As String = ""
         Dim i As Integer
-        If Len(body) < 38 OrElse Not IsNumeric(Mid$(body, 1, 14)) Then Return False
+        If Len(body) < 38 Then Return False
         If Not Date.TryParseExact(Mid$(body, 1, 14), "yyyyMMddHHmmss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, APRSPacketDateTime) Then Return False
         If Not (IsNumeric(Mid$(body, 15, 8)) And IsNumeric(Mid$(body, 24, 7)) And IsNumeric(Mid$(body, 32, 6))) Then Return False
         APRSPacketLongDouble = Val(Mid$(body, 15, 3)) + Val(Mid$(body, 18, 5)) / 60000
