@@ -210,7 +210,11 @@ namespace AxRalraNo
             bool button = cell != null && cell.Type == CellTypeButton;
             DataGridViewRow line = view.Rows[row - 1];
             if (button != line.Cells[col - 1] is DataGridViewButtonCell)
-                line.Cells[col - 1] = button ? new DataGridViewButtonCell() : (DataGridViewCell)new DataGridViewTextBoxCell();
+            {
+                // Mono's Cells[i] = cell inserts the cell and keeps the old one, so the old one goes first.
+                line.Cells.RemoveAt(col - 1);
+                line.Cells.Insert(col - 1, button ? new DataGridViewButtonCell() : (DataGridViewCell)new DataGridViewTextBoxCell());
+            }
             line.Cells[col - 1].Value = cell == null ? "" : button ? cell.ButtonText : cell.Text;
         }
     }
