@@ -96,6 +96,11 @@ namespace RalraNo {
         public void remove_MouseUp(_DSpreadEvents_MouseUpEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                // Before the first add_, or after the last helper was removed, there is no list
+                // and nothing to remove.
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 // helperCount is read once, before any removal. It counts helpers for all event
                 // types, not just MouseUp, and the teardown test below compares against this
                 // pre-removal value.
@@ -177,6 +182,9 @@ namespace RalraNo {
         public void remove_MouseMove(_DSpreadEvents_MouseMoveEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -234,6 +242,9 @@ namespace RalraNo {
         public void remove_MouseDown(_DSpreadEvents_MouseDownEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -291,6 +302,9 @@ namespace RalraNo {
         public void remove_KeyUp(_DSpreadEvents_KeyUpEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -347,6 +361,9 @@ namespace RalraNo {
         public void remove_KeyPress(_DSpreadEvents_KeyPressEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -403,6 +420,9 @@ namespace RalraNo {
         public void remove_KeyDown(_DSpreadEvents_KeyDownEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -459,6 +479,9 @@ namespace RalraNo {
         public void remove_OLEStartDrag(_DSpreadEvents_OLEStartDragEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -515,6 +538,9 @@ namespace RalraNo {
         public void remove_OLESetData(_DSpreadEvents_OLESetDataEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -572,6 +598,9 @@ namespace RalraNo {
         public void remove_OLEGiveFeedback(_DSpreadEvents_OLEGiveFeedbackEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -627,6 +656,9 @@ namespace RalraNo {
         public void remove_OLEDragOver(_DSpreadEvents_OLEDragOverEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -682,6 +714,9 @@ namespace RalraNo {
         public void remove_OLEDragDrop(_DSpreadEvents_OLEDragDropEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -737,6 +772,9 @@ namespace RalraNo {
         public void remove_OLECompleteDrag(_DSpreadEvents_OLECompleteDragEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -793,6 +831,9 @@ namespace RalraNo {
         public void remove_EditChange(_DSpreadEvents_EditChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -849,6 +890,9 @@ namespace RalraNo {
         public void remove_TextTipFetch(_DSpreadEvents_TextTipFetchEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -905,6 +949,9 @@ namespace RalraNo {
         public void remove_ComboSelChange(_DSpreadEvents_ComboSelChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -960,6 +1007,9 @@ namespace RalraNo {
         public void remove_ComboDropDown(_DSpreadEvents_ComboDropDownEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1016,6 +1066,9 @@ namespace RalraNo {
         public void remove_ComboCloseUp(_DSpreadEvents_ComboCloseUpEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1072,6 +1125,9 @@ namespace RalraNo {
         public void remove_PrintMsgBox(_DSpreadEvents_PrintMsgBoxEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1127,6 +1183,9 @@ namespace RalraNo {
         public void remove_VirtualClearData(_DSpreadEvents_VirtualClearDataEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1183,6 +1242,9 @@ namespace RalraNo {
         public void remove_UserFormulaEntered(_DSpreadEvents_UserFormulaEnteredEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1238,6 +1300,9 @@ namespace RalraNo {
         public void remove_TopLeftChange(_DSpreadEvents_TopLeftChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1294,6 +1359,9 @@ namespace RalraNo {
         public void remove_SelChange(_DSpreadEvents_SelChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1349,6 +1417,9 @@ namespace RalraNo {
         public void remove_RowHeightChange(_DSpreadEvents_RowHeightChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1405,6 +1476,9 @@ namespace RalraNo {
         public void remove_RightClick(_DSpreadEvents_RightClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1461,6 +1535,9 @@ namespace RalraNo {
         public void remove_QueryData(_DSpreadEvents_QueryDataEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1516,6 +1593,9 @@ namespace RalraNo {
         public void remove_QueryAdvance(_DSpreadEvents_QueryAdvanceEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1571,6 +1651,9 @@ namespace RalraNo {
         public void remove_PrintAbort(_DSpreadEvents_PrintAbortEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1626,6 +1709,9 @@ namespace RalraNo {
         public void remove_LeaveRow(_DSpreadEvents_LeaveRowEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1681,6 +1767,9 @@ namespace RalraNo {
         public void remove_LeaveCell(_DSpreadEvents_LeaveCellEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1737,6 +1826,9 @@ namespace RalraNo {
         public void remove_EnterRow(_DSpreadEvents_EnterRowEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1792,6 +1884,9 @@ namespace RalraNo {
         public void remove_EditMode(_DSpreadEvents_EditModeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1848,6 +1943,9 @@ namespace RalraNo {
         public void remove_EditError(_DSpreadEvents_EditErrorEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1903,6 +2001,9 @@ namespace RalraNo {
         public void remove_DrawItem(_DSpreadEvents_DrawItemEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -1959,6 +2060,9 @@ namespace RalraNo {
         public void remove_DragDropBlock(_DSpreadEvents_DragDropBlockEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -2015,6 +2119,9 @@ namespace RalraNo {
         public void remove_DblClick(_DSpreadEvents_DblClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -2072,6 +2179,9 @@ namespace RalraNo {
         public void remove_DataFill(_DSpreadEvents_DataFillEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -2129,6 +2239,9 @@ namespace RalraNo {
         public void remove_DataColConfig(_DSpreadEvents_DataColConfigEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -2185,6 +2298,9 @@ namespace RalraNo {
         public void remove_CustomFunction(_DSpreadEvents_CustomFunctionEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -2241,6 +2357,9 @@ namespace RalraNo {
         public void remove_ColWidthChange(_DSpreadEvents_ColWidthChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -2296,6 +2415,9 @@ namespace RalraNo {
         public void remove_Click(_DSpreadEvents_ClickEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -2351,6 +2473,9 @@ namespace RalraNo {
         public void remove_Change(_DSpreadEvents_ChangeEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -2407,6 +2532,9 @@ namespace RalraNo {
         public void remove_ButtonClicked(_DSpreadEvents_ButtonClickedEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -2462,6 +2590,9 @@ namespace RalraNo {
         public void remove_BlockSelected(_DSpreadEvents_BlockSelectedEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {
@@ -2518,6 +2649,9 @@ namespace RalraNo {
         public void remove_Advance(_DSpreadEvents_AdvanceEventHandler handler) {
             System.Threading.Monitor.Enter(this);
             try {
+                if ((this.m_aEventSinkHelpers == null)) {
+                    return;
+                }
                 int helperCount = this.m_aEventSinkHelpers.Count;
                 int i = 0;
                 if ((0 < helperCount)) {

@@ -87,7 +87,7 @@ Public Class MessageQueue
             Dim lat As Double
             Dim lon As Double
             Dim buffer As String = "$GPRMC,"
-            buffer &= Format(APRSlib2.APRSPacketDateTime, "hhmmss") & ".000" & ",A,"
+            buffer &= Format(APRSlib2.APRSPacketDateTime, "HHmmss") & ".000" & ",A,"
             'Do Lat
             lat = APRSlib2.APRSPacketLatDouble
             If lat < 0 Then NS = "S" Else NS = "N"
@@ -153,7 +153,7 @@ Public Class MessageQueue
 
         Dim I As Integer
         With queueSpread
-            For I = 1 To .MaxRows
+            For I = .MaxRows To 1 Step -1
                 .Row = I
                 .Col = 1
                 If .Value = FromCall Then
@@ -212,7 +212,7 @@ Public Class MessageQueue
                 End If
             Next
             MyDataTable = Nothing
-            Return False
+            Return ""
         End If
     End Function
 
@@ -269,7 +269,7 @@ Public Class MessageQueue
             End If
         Next
         MyDataTable = Nothing
-        Return False
+        Return ""
     End Function
     Public Function getDriverIDfromNAme(ByVal DriverName As String)
         If DriverName = "" Then Return 0
@@ -369,6 +369,7 @@ Public Class MessageQueue
             End With
             Rename(txtdirectory & FileID & ".XOT", txtdirectory & FileID & ".XML")
         Catch ex As Exception
+            If Not textoutput Is Nothing Then textoutput.Close()
             MsgBox("Get Latest Positions " & ex.Message)
             Return False
         End Try
@@ -378,9 +379,10 @@ Public Class MessageQueue
     End Function
 
     Public Function LogMessageToXML(ByVal vehicle As String, ByVal driver As String, ByVal Lat As Double, ByVal Lon As Double, ByVal posDateTime As DateTime, ByVal speed As Integer, ByVal Course As Integer, ByVal altitude As Long, ByVal MessageType As Short, ByVal FromMessageCall As String, ByVal ToMessageCall As String, ByVal MessageText As String, ByVal MessageSequence As String, ByVal JobID As String, ByVal txtdirectory As String)
+        Dim textoutput As System.Xml.XmlTextWriter
         Try
             Dim FileID As String = Format(DateDiff("s", DateSerial(1970, 1, 1), Now), "00000000") & Format(Rnd() * 1000, "000")
-            Dim textoutput As New System.Xml.XmlTextWriter(txtdirectory & FileID & ".XOT", Nothing)
+            textoutput = New System.Xml.XmlTextWriter(txtdirectory & FileID & ".XOT", Nothing)
 
             With textoutput
                 .Formatting = Xml.Formatting.Indented
@@ -414,6 +416,7 @@ Public Class MessageQueue
             Rename(txtdirectory & FileID & ".XOT", txtdirectory & FileID & ".XML")
             Return True
         Catch ex As Exception
+            If Not textoutput Is Nothing Then textoutput.Close()
             MsgBox("Log Positions " & ex.Message)
             Return False
         End Try

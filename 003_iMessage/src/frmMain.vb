@@ -247,7 +247,7 @@ Public Class frmMain
         Dim i As Integer
         SyncLock lckMessagequeue
             With AxvaOutgoingMessageQueue
-                For i = 1 To .MaxRows
+                For i = .MaxRows To 1 Step -1
                     .Row = i
                     .Col = 1
                     If .Value = FromCall Then
@@ -675,7 +675,7 @@ Alljobsbit1:
         If x = 0 Then Exit Sub
 
         t = Mid$(InputText.Text, 1, x - 1)
-        If Len(InputText.Text) > x + 1 Then
+        If Len(InputText.Text) > x Then
             InputText.Text = Mid$(InputText.Text, x + 1)
         Else
             InputText.Text = ""
@@ -843,8 +843,8 @@ Alljobsbit1:
 
     Private Sub OpenNetworkConnection()
         Try
-            ' Runs on every tick while the stream cannot be read. Each time this branch is taken,
-            ' another Null line is queued, to be sent every 10 seconds after an offset of 4.
+            ' Runs on every tick while the stream cannot be read. Each time a connect succeeds,
+            ' a Null line is queued, to be sent every 10 seconds after an offset of 4.
             If Not ClientTCP.Stream.CanRead() Then
                 MarkAsDisconnected()
                 Try
@@ -853,12 +853,12 @@ Alljobsbit1:
                     ClientTCP.Connect("localhost", 5001)
                     ClientTCP.BeginReceive(marData)
                     Button1.Text = "Connected"
+
+                    Dim MessageLine As String
+                    MessageLine = MessageLib.GenerateMessageLine(myCall, ToCall, APRSlib2.MessageType.Null, myCall, ToCall, myCall, "000000000000000")
+                    AddMessageQueue(MessageLine, 10, 4)
                 Catch ex As Exception
                 End Try
-
-                Dim MessageLine As String
-                MessageLine = MessageLib.GenerateMessageLine(myCall, ToCall, APRSlib2.MessageType.Null, myCall, ToCall, myCall, "000000000000000")
-                AddMessageQueue(MessageLine, 10, 4)
             End If
 
         Catch ex As Exception
@@ -1160,7 +1160,7 @@ Alljobsbit1:
                             TabControl1.SelectedTab = P2Ptab
                         Else
                             'Send the message : 
-                            lclMessage = MessageLib.GenerateMessageLine(myCall, ToCall, iMessage.APRSlib2.MessageType.JobAccept, myCall, ToCall, lclMessageID, 0)
+                            lclMessage = MessageLib.GenerateMessageLine(myCall, ToCall, iMessage.APRSlib2.MessageType.JobAccept, myCall, lclFromCall, lclMessageID, 0)
                             AddMessageQueue(lclMessage, 60, 2)
                             .Col = 6 : .Value = MessageQueue.MessageTypeToDescription(APRSlib2.MessageType.JobAccept)
                         End If
@@ -1169,7 +1169,7 @@ Alljobsbit1:
                     ' is still queued.
                     Case 8  'Decline
 
-                        lclMessage = MessageLib.GenerateMessageLine(myCall, ToCall, iMessage.APRSlib2.MessageType.JobDecline, myCall, ToCall, lclMessageID, 0)
+                        lclMessage = MessageLib.GenerateMessageLine(myCall, ToCall, iMessage.APRSlib2.MessageType.JobDecline, myCall, lclFromCall, lclMessageID, 0)
                         AddMessageQueue(lclMessage, 60, 2)
                         DeleteJobByID(lclMessageID)
 
@@ -1183,7 +1183,7 @@ Alljobsbit1:
                             'Clear the job to the (alljobs) queue if already complete - or P2P
                             DeleteJobByID(lclMessageID)
                         Else
-                            lclMessage = MessageLib.GenerateMessageLine(myCall, ToCall, iMessage.APRSlib2.MessageType.JobComplete, myCall, ToCall, lclMessageID, 0)
+                            lclMessage = MessageLib.GenerateMessageLine(myCall, ToCall, iMessage.APRSlib2.MessageType.JobComplete, myCall, lclFromCall, lclMessageID, 0)
                             AddMessageQueue(lclMessage, 60, 2)
                         End If
 

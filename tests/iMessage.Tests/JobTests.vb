@@ -27,9 +27,9 @@ Public Class JobTests
     Public Sub ConnectSendsTheKeepAliveAndReconnectsAfterALoss()
         Using s As New Station()
             Dim f = s.Open("TRUCK1")
-            Station.Pump(1.5)
+            Station.Pump(3.5)
             Assert.Equal("Connect", f.Button1.Text)
-            Assert.Contains(Station.Queued(f, True), Function(d) d.APRSPacketMessageType = MT.Null)
+            Assert.DoesNotContain(Station.Queued(f, True), Function(d) d.APRSPacketMessageType = MT.Null)
             s.StartServer()
             Assert.True(Station.Pump(5, Function() f.Button1.Text = "Connected" AndAlso s.Received().Exists(Function(d) d.APRSPacketMessageType = MT.Null)))
             s.StopServer()
@@ -160,7 +160,7 @@ Public Class JobTests
             Station.SendJob(p(0), p(1), "Second job")
             Station.Click(p(1).axvaJobQueue, 7, 2)
             Assert.Equal("ACCPTED JOB", Station.Cell(p(1).axvaJobQueue, 6, 2))
-            Assert.True(Station.Pump(15, Function() Station.PopUps().Exists(Function(t) t.StartsWith("TRUCK2 has just ACCEPTED the job"))))
+            Assert.True(Station.Pump(15, Function() Station.PopUps().Exists(Function(t) t.StartsWith("TRUCK2 has just ACCEPTED the job from TRUCK1"))))
             Assert.Equal("ACCPTED JOB", Station.Cell(p(0).AxvaAllJobQueue, 6, 1))
             Station.Click(p(1).axvaJobQueue, 8, 1)
             Assert.Equal("First job", Station.Cell(p(1).axvaJobQueue, 3, 1))
@@ -168,7 +168,7 @@ Public Class JobTests
             Assert.True(Station.Pump(10, Function() Station.Idle(p(1))))
             Station.Click(p(1).axvaJobQueue, 9, 1)
             Assert.EndsWith("JobComplete", Station.QueuedTypes(p(1)))
-            Assert.True(Station.Pump(15, Function() Station.PopUps().Exists(Function(t) t.StartsWith("TRUCK2 has just DECLINED the job")) AndAlso Station.PopUps().Exists(Function(t) t.StartsWith("TRUCK2 has just FINISHED the job"))))
+            Assert.True(Station.Pump(15, Function() Station.PopUps().Exists(Function(t) t.StartsWith("TRUCK2 has just DECLINED the job from TRUCK1")) AndAlso Station.PopUps().Exists(Function(t) t.StartsWith("TRUCK2 has just FINISHED the job from TRUCK1"))))
         End Using
     End Sub
 

@@ -54,6 +54,7 @@ Public Class LineTests
         Assert.Equal(New Date(2004, 1, 3, 19, 12, 23), d.APRSPacketDateTime)
         Assert.Equal(-(34 + 23.422 / 60), d.APRSPacketLatDouble, 6)
         Assert.Equal(150 + 52.923 / 60, d.APRSPacketLongDouble, 6)
+        Assert.StartsWith("$GPRMC,191223.000,A,", New MessageQueue(Nothing).APRSGPRMCLine(GenerateMessageLine("A1", "ISERV", APRSlib2.MessageType.PositionReport, "A1", "ISERV", "2004010319122315052923E3423422S0000000", 0)))
         Assert.False(Decode(GenerateMessageLine("A1", "ISERV", APRSlib2.MessageType.PositionReport, "A1", "ISERV", "20040103191223150529X", 0)).APRSPositionGood)
     End Sub
 

@@ -94,6 +94,8 @@ Public Class RuleTests
             Dim two = Station.Incoming(f, MT.UserAdd, "ISERV", "TRUCK2", "TRUCK6")
             f.InputText.Text = one + vbCr + two + vbLf + "U1" + vbCrLf + ack + vbCrLf + "part"
             Assert.True(Station.Pump(5, Function() f.InputText.Text = "part"))
+            f.InputText.Text = one + vbCrLf + "I"
+            Assert.True(Station.Pump(5, Function() f.InputText.Text = "I"))
             Assert.Equal({"TRUCK5", "TRUCK6"}, f.ListVehicles.Items.Cast(Of String))
             Assert.DoesNotContain("P2PMessage", Station.QueuedTypes(f))
             Assert.Equal(2, f.AxvaLiveMessages.MaxRows)
@@ -120,6 +122,12 @@ Public Class RuleTests
             Assert.Equal(0, grid.MaxRows)
             Assert.Equal(0, f.AxvaAllJobQueue.MaxRows)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub RemovingAGridEventHandlerThatWasNeverAddedDoesNothing()
+        Dim provider = GetType(RalraNo.ActionConstants).Assembly.GetType("RalraNo._DSpreadEvents_EventProvider")
+        provider.GetMethod("remove_MouseUp").Invoke(Activator.CreateInstance(provider, New Object() {Nothing}), New Object() {Nothing})
     End Sub
 
     <Fact>
