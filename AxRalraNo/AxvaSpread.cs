@@ -825,9 +825,9 @@ namespace AxRalraNo
         ///</summary>
         internal void RaiseOnMouseUpEvent(object sender, _DSpreadEvents_MouseUpEvent e)
         {
-            if ((a != null))
+            if ((mouseUpEventHandler != null))
             {
-                a(sender, e);
+                mouseUpEventHandler(sender, e);
             }
         }
         
@@ -836,9 +836,9 @@ namespace AxRalraNo
         ///</summary>
         internal void RaiseOnMouseMoveEvent(object sender, _DSpreadEvents_MouseMoveEvent e)
         {
-            if ((b != null))
+            if ((mouseMoveEventHandler != null))
             {
-                b(sender, e);
+                mouseMoveEventHandler(sender, e);
             }
         }
         
@@ -847,9 +847,9 @@ namespace AxRalraNo
         ///</summary>
         internal void RaiseOnMouseDownEvent(object sender, _DSpreadEvents_MouseDownEvent e)
         {
-            if ((c != null))
+            if ((mouseDownEventHandler != null))
             {
-                c(sender, e);
+                mouseDownEventHandler(sender, e);
             }
         }
         
@@ -858,9 +858,9 @@ namespace AxRalraNo
         ///</summary>
         internal void RaiseOnKeyUpEvent(object sender, _DSpreadEvents_KeyUpEvent e)
         {
-            if ((d != null))
+            if ((keyUpEventHandler != null))
             {
-                d(sender, e);
+                keyUpEventHandler(sender, e);
             }
         }
     }

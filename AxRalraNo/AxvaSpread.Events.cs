@@ -14,93 +14,93 @@ namespace AxRalraNo
         
         private System.Windows.Forms.AxHost.ConnectionPointCookie cookie;
         
-        private _DSpreadEvents_MouseUpEventHandler a;
+        private _DSpreadEvents_MouseUpEventHandler mouseUpEventHandler;
         
-        private _DSpreadEvents_MouseMoveEventHandler b;
+        private _DSpreadEvents_MouseMoveEventHandler mouseMoveEventHandler;
         
-        private _DSpreadEvents_MouseDownEventHandler c;
+        private _DSpreadEvents_MouseDownEventHandler mouseDownEventHandler;
         
-        private _DSpreadEvents_KeyUpEventHandler d;
+        private _DSpreadEvents_KeyUpEventHandler keyUpEventHandler;
         
-        private _DSpreadEvents_KeyPressEventHandler f;
+        private _DSpreadEvents_KeyPressEventHandler keyPressEventHandler;
         
-        private _DSpreadEvents_KeyDownEventHandler g;
+        private _DSpreadEvents_KeyDownEventHandler keyDownEventHandler;
         
-        private _DSpreadEvents_OLEStartDragEventHandler h;
+        private _DSpreadEvents_OLEStartDragEventHandler oleStartDragHandler;
         
-        private _DSpreadEvents_OLESetDataEventHandler i;
+        private _DSpreadEvents_OLESetDataEventHandler oleSetDataHandler;
         
-        private _DSpreadEvents_OLEGiveFeedbackEventHandler j;
+        private _DSpreadEvents_OLEGiveFeedbackEventHandler oleGiveFeedbackHandler;
         
-        private _DSpreadEvents_OLEDragOverEventHandler k;
+        private _DSpreadEvents_OLEDragOverEventHandler oleDragOverHandler;
         
-        private _DSpreadEvents_OLEDragDropEventHandler l;
+        private _DSpreadEvents_OLEDragDropEventHandler oleDragDropHandler;
         
-        private _DSpreadEvents_OLECompleteDragEventHandler m;
+        private _DSpreadEvents_OLECompleteDragEventHandler oleCompleteDragHandler;
         
-        private _DSpreadEvents_EditChangeEventHandler n;
+        private _DSpreadEvents_EditChangeEventHandler editChangeHandler;
         
-        private _DSpreadEvents_TextTipFetchEventHandler o;
+        private _DSpreadEvents_TextTipFetchEventHandler textTipFetchHandler;
         
-        private _DSpreadEvents_ComboSelChangeEventHandler p;
+        private _DSpreadEvents_ComboSelChangeEventHandler comboSelChangeHandler;
         
-        private _DSpreadEvents_ComboDropDownEventHandler q;
+        private _DSpreadEvents_ComboDropDownEventHandler comboDropDownHandler;
         
-        private _DSpreadEvents_ComboCloseUpEventHandler r;
+        private _DSpreadEvents_ComboCloseUpEventHandler comboCloseUpHandler;
         
-        private _DSpreadEvents_PrintMsgBoxEventHandler s;
+        private _DSpreadEvents_PrintMsgBoxEventHandler printMsgBoxHandler;
         
-        private _DSpreadEvents_VirtualClearDataEventHandler t;
+        private _DSpreadEvents_VirtualClearDataEventHandler virtualClearDataHandler;
         
-        private _DSpreadEvents_UserFormulaEnteredEventHandler u;
+        private _DSpreadEvents_UserFormulaEnteredEventHandler userFormulaEnteredHandler;
         
-        private _DSpreadEvents_TopLeftChangeEventHandler v;
+        private _DSpreadEvents_TopLeftChangeEventHandler topLeftChangeHandler;
         
-        private _DSpreadEvents_SelChangeEventHandler w;
+        private _DSpreadEvents_SelChangeEventHandler selChangeHandler;
         
-        private _DSpreadEvents_RowHeightChangeEventHandler z;
+        private _DSpreadEvents_RowHeightChangeEventHandler rowHeightChangeHandler;
         
-        private _DSpreadEvents_RightClickEventHandler aa;
+        private _DSpreadEvents_RightClickEventHandler rightClickHandler;
         
-        private _DSpreadEvents_QueryDataEventHandler ab;
+        private _DSpreadEvents_QueryDataEventHandler queryDataHandler;
         
-        private _DSpreadEvents_QueryAdvanceEventHandler ac;
+        private _DSpreadEvents_QueryAdvanceEventHandler queryAdvanceHandler;
         
-        private _DSpreadEvents_PrintAbortEventHandler ad;
+        private _DSpreadEvents_PrintAbortEventHandler printAbortHandler;
         
-        private _DSpreadEvents_LeaveRowEventHandler ae;
+        private _DSpreadEvents_LeaveRowEventHandler leaveRowHandler;
         
-        private _DSpreadEvents_LeaveCellEventHandler af;
+        private _DSpreadEvents_LeaveCellEventHandler leaveCellHandler;
         
-        private _DSpreadEvents_EnterRowEventHandler ag;
+        private _DSpreadEvents_EnterRowEventHandler enterRowHandler;
         
-        private _DSpreadEvents_EditModeEventHandler ah;
+        private _DSpreadEvents_EditModeEventHandler editModeEventHandler;
         
-        private _DSpreadEvents_EditErrorEventHandler ai;
+        private _DSpreadEvents_EditErrorEventHandler editErrorHandler;
         
-        private _DSpreadEvents_DrawItemEventHandler aj;
+        private _DSpreadEvents_DrawItemEventHandler drawItemHandler;
         
-        private _DSpreadEvents_DragDropBlockEventHandler ak;
+        private _DSpreadEvents_DragDropBlockEventHandler dragDropBlockHandler;
         
-        private _DSpreadEvents_DblClickEventHandler al;
+        private _DSpreadEvents_DblClickEventHandler dblClickHandler;
         
-        private _DSpreadEvents_DataFillEventHandler am;
+        private _DSpreadEvents_DataFillEventHandler dataFillHandler;
         
-        private _DSpreadEvents_DataColConfigEventHandler an;
+        private _DSpreadEvents_DataColConfigEventHandler dataColConfigHandler;
         
-        private _DSpreadEvents_CustomFunctionEventHandler ao;
+        private _DSpreadEvents_CustomFunctionEventHandler customFunctionHandler;
         
-        private _DSpreadEvents_ColWidthChangeEventHandler ap;
+        private _DSpreadEvents_ColWidthChangeEventHandler colWidthChangeHandler;
         
-        private _DSpreadEvents_ClickEventHandler aq;
+        private _DSpreadEvents_ClickEventHandler clickEventHandler;
         
-        private _DSpreadEvents_ChangeEventHandler ar;
+        private _DSpreadEvents_ChangeEventHandler changeHandler;
         
-        private _DSpreadEvents_ButtonClickedEventHandler at;
+        private _DSpreadEvents_ButtonClickedEventHandler buttonClickedHandler;
         
-        private _DSpreadEvents_BlockSelectedEventHandler au;
+        private _DSpreadEvents_BlockSelectedEventHandler blockSelectedHandler;
         
-        private _DSpreadEvents_AdvanceEventHandler av;
+        private _DSpreadEvents_AdvanceEventHandler advanceHandler;
         
         public AxvaSpread() : 
                 base("b2738c63-2471-46cf-95a8-a0e93d1d7d81") {
@@ -216,484 +216,484 @@ namespace AxRalraNo
         public event _DSpreadEvents_MouseUpEventHandler MouseUpEvent {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.a = ((_DSpreadEvents_MouseUpEventHandler)(System.Delegate.Combine(this.a, value)));
+                this.mouseUpEventHandler = ((_DSpreadEvents_MouseUpEventHandler)(System.Delegate.Combine(this.mouseUpEventHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.a = ((_DSpreadEvents_MouseUpEventHandler)(System.Delegate.Remove(this.a, value)));
+                this.mouseUpEventHandler = ((_DSpreadEvents_MouseUpEventHandler)(System.Delegate.Remove(this.mouseUpEventHandler, value)));
             }
         }
         
         public event _DSpreadEvents_MouseMoveEventHandler MouseMoveEvent {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.b = ((_DSpreadEvents_MouseMoveEventHandler)(System.Delegate.Combine(this.b, value)));
+                this.mouseMoveEventHandler = ((_DSpreadEvents_MouseMoveEventHandler)(System.Delegate.Combine(this.mouseMoveEventHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.b = ((_DSpreadEvents_MouseMoveEventHandler)(System.Delegate.Remove(this.b, value)));
+                this.mouseMoveEventHandler = ((_DSpreadEvents_MouseMoveEventHandler)(System.Delegate.Remove(this.mouseMoveEventHandler, value)));
             }
         }
         
         public event _DSpreadEvents_MouseDownEventHandler MouseDownEvent {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.c = ((_DSpreadEvents_MouseDownEventHandler)(System.Delegate.Combine(this.c, value)));
+                this.mouseDownEventHandler = ((_DSpreadEvents_MouseDownEventHandler)(System.Delegate.Combine(this.mouseDownEventHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.c = ((_DSpreadEvents_MouseDownEventHandler)(System.Delegate.Remove(this.c, value)));
+                this.mouseDownEventHandler = ((_DSpreadEvents_MouseDownEventHandler)(System.Delegate.Remove(this.mouseDownEventHandler, value)));
             }
         }
         
         public event _DSpreadEvents_KeyUpEventHandler KeyUpEvent {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.d = ((_DSpreadEvents_KeyUpEventHandler)(System.Delegate.Combine(this.d, value)));
+                this.keyUpEventHandler = ((_DSpreadEvents_KeyUpEventHandler)(System.Delegate.Combine(this.keyUpEventHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.d = ((_DSpreadEvents_KeyUpEventHandler)(System.Delegate.Remove(this.d, value)));
+                this.keyUpEventHandler = ((_DSpreadEvents_KeyUpEventHandler)(System.Delegate.Remove(this.keyUpEventHandler, value)));
             }
         }
         
         public event _DSpreadEvents_KeyPressEventHandler KeyPressEvent {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.f = ((_DSpreadEvents_KeyPressEventHandler)(System.Delegate.Combine(this.f, value)));
+                this.keyPressEventHandler = ((_DSpreadEvents_KeyPressEventHandler)(System.Delegate.Combine(this.keyPressEventHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.f = ((_DSpreadEvents_KeyPressEventHandler)(System.Delegate.Remove(this.f, value)));
+                this.keyPressEventHandler = ((_DSpreadEvents_KeyPressEventHandler)(System.Delegate.Remove(this.keyPressEventHandler, value)));
             }
         }
         
         public event _DSpreadEvents_KeyDownEventHandler KeyDownEvent {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.g = ((_DSpreadEvents_KeyDownEventHandler)(System.Delegate.Combine(this.g, value)));
+                this.keyDownEventHandler = ((_DSpreadEvents_KeyDownEventHandler)(System.Delegate.Combine(this.keyDownEventHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.g = ((_DSpreadEvents_KeyDownEventHandler)(System.Delegate.Remove(this.g, value)));
+                this.keyDownEventHandler = ((_DSpreadEvents_KeyDownEventHandler)(System.Delegate.Remove(this.keyDownEventHandler, value)));
             }
         }
         
         public event _DSpreadEvents_OLEStartDragEventHandler OLEStartDrag {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.h = ((_DSpreadEvents_OLEStartDragEventHandler)(System.Delegate.Combine(this.h, value)));
+                this.oleStartDragHandler = ((_DSpreadEvents_OLEStartDragEventHandler)(System.Delegate.Combine(this.oleStartDragHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.h = ((_DSpreadEvents_OLEStartDragEventHandler)(System.Delegate.Remove(this.h, value)));
+                this.oleStartDragHandler = ((_DSpreadEvents_OLEStartDragEventHandler)(System.Delegate.Remove(this.oleStartDragHandler, value)));
             }
         }
         
         public event _DSpreadEvents_OLESetDataEventHandler OLESetData {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.i = ((_DSpreadEvents_OLESetDataEventHandler)(System.Delegate.Combine(this.i, value)));
+                this.oleSetDataHandler = ((_DSpreadEvents_OLESetDataEventHandler)(System.Delegate.Combine(this.oleSetDataHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.i = ((_DSpreadEvents_OLESetDataEventHandler)(System.Delegate.Remove(this.i, value)));
+                this.oleSetDataHandler = ((_DSpreadEvents_OLESetDataEventHandler)(System.Delegate.Remove(this.oleSetDataHandler, value)));
             }
         }
         
         public event _DSpreadEvents_OLEGiveFeedbackEventHandler OLEGiveFeedback {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.j = ((_DSpreadEvents_OLEGiveFeedbackEventHandler)(System.Delegate.Combine(this.j, value)));
+                this.oleGiveFeedbackHandler = ((_DSpreadEvents_OLEGiveFeedbackEventHandler)(System.Delegate.Combine(this.oleGiveFeedbackHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.j = ((_DSpreadEvents_OLEGiveFeedbackEventHandler)(System.Delegate.Remove(this.j, value)));
+                this.oleGiveFeedbackHandler = ((_DSpreadEvents_OLEGiveFeedbackEventHandler)(System.Delegate.Remove(this.oleGiveFeedbackHandler, value)));
             }
         }
         
         public event _DSpreadEvents_OLEDragOverEventHandler OLEDragOver {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.k = ((_DSpreadEvents_OLEDragOverEventHandler)(System.Delegate.Combine(this.k, value)));
+                this.oleDragOverHandler = ((_DSpreadEvents_OLEDragOverEventHandler)(System.Delegate.Combine(this.oleDragOverHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.k = ((_DSpreadEvents_OLEDragOverEventHandler)(System.Delegate.Remove(this.k, value)));
+                this.oleDragOverHandler = ((_DSpreadEvents_OLEDragOverEventHandler)(System.Delegate.Remove(this.oleDragOverHandler, value)));
             }
         }
         
         public event _DSpreadEvents_OLEDragDropEventHandler OLEDragDrop {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.l = ((_DSpreadEvents_OLEDragDropEventHandler)(System.Delegate.Combine(this.l, value)));
+                this.oleDragDropHandler = ((_DSpreadEvents_OLEDragDropEventHandler)(System.Delegate.Combine(this.oleDragDropHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.l = ((_DSpreadEvents_OLEDragDropEventHandler)(System.Delegate.Remove(this.l, value)));
+                this.oleDragDropHandler = ((_DSpreadEvents_OLEDragDropEventHandler)(System.Delegate.Remove(this.oleDragDropHandler, value)));
             }
         }
         
         public event _DSpreadEvents_OLECompleteDragEventHandler OLECompleteDrag {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.m = ((_DSpreadEvents_OLECompleteDragEventHandler)(System.Delegate.Combine(this.m, value)));
+                this.oleCompleteDragHandler = ((_DSpreadEvents_OLECompleteDragEventHandler)(System.Delegate.Combine(this.oleCompleteDragHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.m = ((_DSpreadEvents_OLECompleteDragEventHandler)(System.Delegate.Remove(this.m, value)));
+                this.oleCompleteDragHandler = ((_DSpreadEvents_OLECompleteDragEventHandler)(System.Delegate.Remove(this.oleCompleteDragHandler, value)));
             }
         }
         
         public event _DSpreadEvents_EditChangeEventHandler EditChange {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.n = ((_DSpreadEvents_EditChangeEventHandler)(System.Delegate.Combine(this.n, value)));
+                this.editChangeHandler = ((_DSpreadEvents_EditChangeEventHandler)(System.Delegate.Combine(this.editChangeHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.n = ((_DSpreadEvents_EditChangeEventHandler)(System.Delegate.Remove(this.n, value)));
+                this.editChangeHandler = ((_DSpreadEvents_EditChangeEventHandler)(System.Delegate.Remove(this.editChangeHandler, value)));
             }
         }
         
         public event _DSpreadEvents_TextTipFetchEventHandler TextTipFetch {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.o = ((_DSpreadEvents_TextTipFetchEventHandler)(System.Delegate.Combine(this.o, value)));
+                this.textTipFetchHandler = ((_DSpreadEvents_TextTipFetchEventHandler)(System.Delegate.Combine(this.textTipFetchHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.o = ((_DSpreadEvents_TextTipFetchEventHandler)(System.Delegate.Remove(this.o, value)));
+                this.textTipFetchHandler = ((_DSpreadEvents_TextTipFetchEventHandler)(System.Delegate.Remove(this.textTipFetchHandler, value)));
             }
         }
         
         public event _DSpreadEvents_ComboSelChangeEventHandler ComboSelChange {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.p = ((_DSpreadEvents_ComboSelChangeEventHandler)(System.Delegate.Combine(this.p, value)));
+                this.comboSelChangeHandler = ((_DSpreadEvents_ComboSelChangeEventHandler)(System.Delegate.Combine(this.comboSelChangeHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.p = ((_DSpreadEvents_ComboSelChangeEventHandler)(System.Delegate.Remove(this.p, value)));
+                this.comboSelChangeHandler = ((_DSpreadEvents_ComboSelChangeEventHandler)(System.Delegate.Remove(this.comboSelChangeHandler, value)));
             }
         }
         
         public event _DSpreadEvents_ComboDropDownEventHandler ComboDropDown {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.q = ((_DSpreadEvents_ComboDropDownEventHandler)(System.Delegate.Combine(this.q, value)));
+                this.comboDropDownHandler = ((_DSpreadEvents_ComboDropDownEventHandler)(System.Delegate.Combine(this.comboDropDownHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.q = ((_DSpreadEvents_ComboDropDownEventHandler)(System.Delegate.Remove(this.q, value)));
+                this.comboDropDownHandler = ((_DSpreadEvents_ComboDropDownEventHandler)(System.Delegate.Remove(this.comboDropDownHandler, value)));
             }
         }
         
         public event _DSpreadEvents_ComboCloseUpEventHandler ComboCloseUp {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.r = ((_DSpreadEvents_ComboCloseUpEventHandler)(System.Delegate.Combine(this.r, value)));
+                this.comboCloseUpHandler = ((_DSpreadEvents_ComboCloseUpEventHandler)(System.Delegate.Combine(this.comboCloseUpHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.r = ((_DSpreadEvents_ComboCloseUpEventHandler)(System.Delegate.Remove(this.r, value)));
+                this.comboCloseUpHandler = ((_DSpreadEvents_ComboCloseUpEventHandler)(System.Delegate.Remove(this.comboCloseUpHandler, value)));
             }
         }
         
         public event _DSpreadEvents_PrintMsgBoxEventHandler PrintMsgBox {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.s = ((_DSpreadEvents_PrintMsgBoxEventHandler)(System.Delegate.Combine(this.s, value)));
+                this.printMsgBoxHandler = ((_DSpreadEvents_PrintMsgBoxEventHandler)(System.Delegate.Combine(this.printMsgBoxHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.s = ((_DSpreadEvents_PrintMsgBoxEventHandler)(System.Delegate.Remove(this.s, value)));
+                this.printMsgBoxHandler = ((_DSpreadEvents_PrintMsgBoxEventHandler)(System.Delegate.Remove(this.printMsgBoxHandler, value)));
             }
         }
         
         public event _DSpreadEvents_VirtualClearDataEventHandler VirtualClearData {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.t = ((_DSpreadEvents_VirtualClearDataEventHandler)(System.Delegate.Combine(this.t, value)));
+                this.virtualClearDataHandler = ((_DSpreadEvents_VirtualClearDataEventHandler)(System.Delegate.Combine(this.virtualClearDataHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.t = ((_DSpreadEvents_VirtualClearDataEventHandler)(System.Delegate.Remove(this.t, value)));
+                this.virtualClearDataHandler = ((_DSpreadEvents_VirtualClearDataEventHandler)(System.Delegate.Remove(this.virtualClearDataHandler, value)));
             }
         }
         
         public event _DSpreadEvents_UserFormulaEnteredEventHandler UserFormulaEntered {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.u = ((_DSpreadEvents_UserFormulaEnteredEventHandler)(System.Delegate.Combine(this.u, value)));
+                this.userFormulaEnteredHandler = ((_DSpreadEvents_UserFormulaEnteredEventHandler)(System.Delegate.Combine(this.userFormulaEnteredHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.u = ((_DSpreadEvents_UserFormulaEnteredEventHandler)(System.Delegate.Remove(this.u, value)));
+                this.userFormulaEnteredHandler = ((_DSpreadEvents_UserFormulaEnteredEventHandler)(System.Delegate.Remove(this.userFormulaEnteredHandler, value)));
             }
         }
         
         public event _DSpreadEvents_TopLeftChangeEventHandler TopLeftChange {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.v = ((_DSpreadEvents_TopLeftChangeEventHandler)(System.Delegate.Combine(this.v, value)));
+                this.topLeftChangeHandler = ((_DSpreadEvents_TopLeftChangeEventHandler)(System.Delegate.Combine(this.topLeftChangeHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.v = ((_DSpreadEvents_TopLeftChangeEventHandler)(System.Delegate.Remove(this.v, value)));
+                this.topLeftChangeHandler = ((_DSpreadEvents_TopLeftChangeEventHandler)(System.Delegate.Remove(this.topLeftChangeHandler, value)));
             }
         }
         
         public event _DSpreadEvents_SelChangeEventHandler SelChange {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.w = ((_DSpreadEvents_SelChangeEventHandler)(System.Delegate.Combine(this.w, value)));
+                this.selChangeHandler = ((_DSpreadEvents_SelChangeEventHandler)(System.Delegate.Combine(this.selChangeHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.w = ((_DSpreadEvents_SelChangeEventHandler)(System.Delegate.Remove(this.w, value)));
+                this.selChangeHandler = ((_DSpreadEvents_SelChangeEventHandler)(System.Delegate.Remove(this.selChangeHandler, value)));
             }
         }
         
         public event _DSpreadEvents_RowHeightChangeEventHandler RowHeightChange {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.z = ((_DSpreadEvents_RowHeightChangeEventHandler)(System.Delegate.Combine(this.z, value)));
+                this.rowHeightChangeHandler = ((_DSpreadEvents_RowHeightChangeEventHandler)(System.Delegate.Combine(this.rowHeightChangeHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.z = ((_DSpreadEvents_RowHeightChangeEventHandler)(System.Delegate.Remove(this.z, value)));
+                this.rowHeightChangeHandler = ((_DSpreadEvents_RowHeightChangeEventHandler)(System.Delegate.Remove(this.rowHeightChangeHandler, value)));
             }
         }
         
         public event _DSpreadEvents_RightClickEventHandler RightClick {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.aa = ((_DSpreadEvents_RightClickEventHandler)(System.Delegate.Combine(this.aa, value)));
+                this.rightClickHandler = ((_DSpreadEvents_RightClickEventHandler)(System.Delegate.Combine(this.rightClickHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.aa = ((_DSpreadEvents_RightClickEventHandler)(System.Delegate.Remove(this.aa, value)));
+                this.rightClickHandler = ((_DSpreadEvents_RightClickEventHandler)(System.Delegate.Remove(this.rightClickHandler, value)));
             }
         }
         
         public event _DSpreadEvents_QueryDataEventHandler QueryData {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.ab = ((_DSpreadEvents_QueryDataEventHandler)(System.Delegate.Combine(this.ab, value)));
+                this.queryDataHandler = ((_DSpreadEvents_QueryDataEventHandler)(System.Delegate.Combine(this.queryDataHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.ab = ((_DSpreadEvents_QueryDataEventHandler)(System.Delegate.Remove(this.ab, value)));
+                this.queryDataHandler = ((_DSpreadEvents_QueryDataEventHandler)(System.Delegate.Remove(this.queryDataHandler, value)));
             }
         }
         
         public event _DSpreadEvents_QueryAdvanceEventHandler QueryAdvance {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.ac = ((_DSpreadEvents_QueryAdvanceEventHandler)(System.Delegate.Combine(this.ac, value)));
+                this.queryAdvanceHandler = ((_DSpreadEvents_QueryAdvanceEventHandler)(System.Delegate.Combine(this.queryAdvanceHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.ac = ((_DSpreadEvents_QueryAdvanceEventHandler)(System.Delegate.Remove(this.ac, value)));
+                this.queryAdvanceHandler = ((_DSpreadEvents_QueryAdvanceEventHandler)(System.Delegate.Remove(this.queryAdvanceHandler, value)));
             }
         }
         
         public event _DSpreadEvents_PrintAbortEventHandler PrintAbort {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.ad = ((_DSpreadEvents_PrintAbortEventHandler)(System.Delegate.Combine(this.ad, value)));
+                this.printAbortHandler = ((_DSpreadEvents_PrintAbortEventHandler)(System.Delegate.Combine(this.printAbortHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.ad = ((_DSpreadEvents_PrintAbortEventHandler)(System.Delegate.Remove(this.ad, value)));
+                this.printAbortHandler = ((_DSpreadEvents_PrintAbortEventHandler)(System.Delegate.Remove(this.printAbortHandler, value)));
             }
         }
         
         public event _DSpreadEvents_LeaveRowEventHandler LeaveRow {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.ae = ((_DSpreadEvents_LeaveRowEventHandler)(System.Delegate.Combine(this.ae, value)));
+                this.leaveRowHandler = ((_DSpreadEvents_LeaveRowEventHandler)(System.Delegate.Combine(this.leaveRowHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.ae = ((_DSpreadEvents_LeaveRowEventHandler)(System.Delegate.Remove(this.ae, value)));
+                this.leaveRowHandler = ((_DSpreadEvents_LeaveRowEventHandler)(System.Delegate.Remove(this.leaveRowHandler, value)));
             }
         }
         
         public event _DSpreadEvents_LeaveCellEventHandler LeaveCell {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.af = ((_DSpreadEvents_LeaveCellEventHandler)(System.Delegate.Combine(this.af, value)));
+                this.leaveCellHandler = ((_DSpreadEvents_LeaveCellEventHandler)(System.Delegate.Combine(this.leaveCellHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.af = ((_DSpreadEvents_LeaveCellEventHandler)(System.Delegate.Remove(this.af, value)));
+                this.leaveCellHandler = ((_DSpreadEvents_LeaveCellEventHandler)(System.Delegate.Remove(this.leaveCellHandler, value)));
             }
         }
         
         public event _DSpreadEvents_EnterRowEventHandler EnterRow {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.ag = ((_DSpreadEvents_EnterRowEventHandler)(System.Delegate.Combine(this.ag, value)));
+                this.enterRowHandler = ((_DSpreadEvents_EnterRowEventHandler)(System.Delegate.Combine(this.enterRowHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.ag = ((_DSpreadEvents_EnterRowEventHandler)(System.Delegate.Remove(this.ag, value)));
+                this.enterRowHandler = ((_DSpreadEvents_EnterRowEventHandler)(System.Delegate.Remove(this.enterRowHandler, value)));
             }
         }
         
         public event _DSpreadEvents_EditModeEventHandler EditModeEvent {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.ah = ((_DSpreadEvents_EditModeEventHandler)(System.Delegate.Combine(this.ah, value)));
+                this.editModeEventHandler = ((_DSpreadEvents_EditModeEventHandler)(System.Delegate.Combine(this.editModeEventHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.ah = ((_DSpreadEvents_EditModeEventHandler)(System.Delegate.Remove(this.ah, value)));
+                this.editModeEventHandler = ((_DSpreadEvents_EditModeEventHandler)(System.Delegate.Remove(this.editModeEventHandler, value)));
             }
         }
         
         public event _DSpreadEvents_EditErrorEventHandler EditError {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.ai = ((_DSpreadEvents_EditErrorEventHandler)(System.Delegate.Combine(this.ai, value)));
+                this.editErrorHandler = ((_DSpreadEvents_EditErrorEventHandler)(System.Delegate.Combine(this.editErrorHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.ai = ((_DSpreadEvents_EditErrorEventHandler)(System.Delegate.Remove(this.ai, value)));
+                this.editErrorHandler = ((_DSpreadEvents_EditErrorEventHandler)(System.Delegate.Remove(this.editErrorHandler, value)));
             }
         }
         
         public event _DSpreadEvents_DrawItemEventHandler DrawItem {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.aj = ((_DSpreadEvents_DrawItemEventHandler)(System.Delegate.Combine(this.aj, value)));
+                this.drawItemHandler = ((_DSpreadEvents_DrawItemEventHandler)(System.Delegate.Combine(this.drawItemHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.aj = ((_DSpreadEvents_DrawItemEventHandler)(System.Delegate.Remove(this.aj, value)));
+                this.drawItemHandler = ((_DSpreadEvents_DrawItemEventHandler)(System.Delegate.Remove(this.drawItemHandler, value)));
             }
         }
         
         public event _DSpreadEvents_DragDropBlockEventHandler DragDropBlock {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.ak = ((_DSpreadEvents_DragDropBlockEventHandler)(System.Delegate.Combine(this.ak, value)));
+                this.dragDropBlockHandler = ((_DSpreadEvents_DragDropBlockEventHandler)(System.Delegate.Combine(this.dragDropBlockHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.ak = ((_DSpreadEvents_DragDropBlockEventHandler)(System.Delegate.Remove(this.ak, value)));
+                this.dragDropBlockHandler = ((_DSpreadEvents_DragDropBlockEventHandler)(System.Delegate.Remove(this.dragDropBlockHandler, value)));
             }
         }
         
         public event _DSpreadEvents_DblClickEventHandler DblClick {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.al = ((_DSpreadEvents_DblClickEventHandler)(System.Delegate.Combine(this.al, value)));
+                this.dblClickHandler = ((_DSpreadEvents_DblClickEventHandler)(System.Delegate.Combine(this.dblClickHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.al = ((_DSpreadEvents_DblClickEventHandler)(System.Delegate.Remove(this.al, value)));
+                this.dblClickHandler = ((_DSpreadEvents_DblClickEventHandler)(System.Delegate.Remove(this.dblClickHandler, value)));
             }
         }
         
         public event _DSpreadEvents_DataFillEventHandler DataFill {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.am = ((_DSpreadEvents_DataFillEventHandler)(System.Delegate.Combine(this.am, value)));
+                this.dataFillHandler = ((_DSpreadEvents_DataFillEventHandler)(System.Delegate.Combine(this.dataFillHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.am = ((_DSpreadEvents_DataFillEventHandler)(System.Delegate.Remove(this.am, value)));
+                this.dataFillHandler = ((_DSpreadEvents_DataFillEventHandler)(System.Delegate.Remove(this.dataFillHandler, value)));
             }
         }
         
         public event _DSpreadEvents_DataColConfigEventHandler DataColConfig {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.an = ((_DSpreadEvents_DataColConfigEventHandler)(System.Delegate.Combine(this.an, value)));
+                this.dataColConfigHandler = ((_DSpreadEvents_DataColConfigEventHandler)(System.Delegate.Combine(this.dataColConfigHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.an = ((_DSpreadEvents_DataColConfigEventHandler)(System.Delegate.Remove(this.an, value)));
+                this.dataColConfigHandler = ((_DSpreadEvents_DataColConfigEventHandler)(System.Delegate.Remove(this.dataColConfigHandler, value)));
             }
         }
         
         public event _DSpreadEvents_CustomFunctionEventHandler CustomFunction {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.ao = ((_DSpreadEvents_CustomFunctionEventHandler)(System.Delegate.Combine(this.ao, value)));
+                this.customFunctionHandler = ((_DSpreadEvents_CustomFunctionEventHandler)(System.Delegate.Combine(this.customFunctionHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.ao = ((_DSpreadEvents_CustomFunctionEventHandler)(System.Delegate.Remove(this.ao, value)));
+                this.customFunctionHandler = ((_DSpreadEvents_CustomFunctionEventHandler)(System.Delegate.Remove(this.customFunctionHandler, value)));
             }
         }
         
         public event _DSpreadEvents_ColWidthChangeEventHandler ColWidthChange {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.ap = ((_DSpreadEvents_ColWidthChangeEventHandler)(System.Delegate.Combine(this.ap, value)));
+                this.colWidthChangeHandler = ((_DSpreadEvents_ColWidthChangeEventHandler)(System.Delegate.Combine(this.colWidthChangeHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.ap = ((_DSpreadEvents_ColWidthChangeEventHandler)(System.Delegate.Remove(this.ap, value)));
+                this.colWidthChangeHandler = ((_DSpreadEvents_ColWidthChangeEventHandler)(System.Delegate.Remove(this.colWidthChangeHandler, value)));
             }
         }
         
         public event _DSpreadEvents_ClickEventHandler ClickEvent {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.aq = ((_DSpreadEvents_ClickEventHandler)(System.Delegate.Combine(this.aq, value)));
+                this.clickEventHandler = ((_DSpreadEvents_ClickEventHandler)(System.Delegate.Combine(this.clickEventHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.aq = ((_DSpreadEvents_ClickEventHandler)(System.Delegate.Remove(this.aq, value)));
+                this.clickEventHandler = ((_DSpreadEvents_ClickEventHandler)(System.Delegate.Remove(this.clickEventHandler, value)));
             }
         }
         
         public event _DSpreadEvents_ChangeEventHandler Change {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.ar = ((_DSpreadEvents_ChangeEventHandler)(System.Delegate.Combine(this.ar, value)));
+                this.changeHandler = ((_DSpreadEvents_ChangeEventHandler)(System.Delegate.Combine(this.changeHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.ar = ((_DSpreadEvents_ChangeEventHandler)(System.Delegate.Remove(this.ar, value)));
+                this.changeHandler = ((_DSpreadEvents_ChangeEventHandler)(System.Delegate.Remove(this.changeHandler, value)));
             }
         }
         
         public event _DSpreadEvents_ButtonClickedEventHandler ButtonClicked {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.at = ((_DSpreadEvents_ButtonClickedEventHandler)(System.Delegate.Combine(this.at, value)));
+                this.buttonClickedHandler = ((_DSpreadEvents_ButtonClickedEventHandler)(System.Delegate.Combine(this.buttonClickedHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.at = ((_DSpreadEvents_ButtonClickedEventHandler)(System.Delegate.Remove(this.at, value)));
+                this.buttonClickedHandler = ((_DSpreadEvents_ButtonClickedEventHandler)(System.Delegate.Remove(this.buttonClickedHandler, value)));
             }
         }
         
         public event _DSpreadEvents_BlockSelectedEventHandler BlockSelected {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.au = ((_DSpreadEvents_BlockSelectedEventHandler)(System.Delegate.Combine(this.au, value)));
+                this.blockSelectedHandler = ((_DSpreadEvents_BlockSelectedEventHandler)(System.Delegate.Combine(this.blockSelectedHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.au = ((_DSpreadEvents_BlockSelectedEventHandler)(System.Delegate.Remove(this.au, value)));
+                this.blockSelectedHandler = ((_DSpreadEvents_BlockSelectedEventHandler)(System.Delegate.Remove(this.blockSelectedHandler, value)));
             }
         }
         
         public event _DSpreadEvents_AdvanceEventHandler Advance {
             [MethodImpl(MethodImplOptions.Synchronized)]
             add {
-                this.av = ((_DSpreadEvents_AdvanceEventHandler)(System.Delegate.Combine(this.av, value)));
+                this.advanceHandler = ((_DSpreadEvents_AdvanceEventHandler)(System.Delegate.Combine(this.advanceHandler, value)));
             }
             [MethodImpl(MethodImplOptions.Synchronized)]
             remove {
-                this.av = ((_DSpreadEvents_AdvanceEventHandler)(System.Delegate.Remove(this.av, value)));
+                this.advanceHandler = ((_DSpreadEvents_AdvanceEventHandler)(System.Delegate.Remove(this.advanceHandler, value)));
             }
         }
     }

@@ -4,7 +4,7 @@ namespace AxRalraNo
     {
         internal void RaiseOnKeyPressEvent(object sender, _DSpreadEvents_KeyPressEvent e)
         {
-            _DSpreadEvents_KeyPressEventHandler keyPressEvent = this.f;
+            _DSpreadEvents_KeyPressEventHandler keyPressEvent = this.keyPressEventHandler;
             if ((keyPressEvent != null))
             {
                 keyPressEvent(sender, e);
@@ -12,7 +12,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnKeyDownEvent(object sender, _DSpreadEvents_KeyDownEvent e)
         {
-            _DSpreadEvents_KeyDownEventHandler keyDownEvent = this.g;
+            _DSpreadEvents_KeyDownEventHandler keyDownEvent = this.keyDownEventHandler;
             if ((keyDownEvent != null))
             {
                 keyDownEvent(sender, e);
@@ -20,55 +20,55 @@ namespace AxRalraNo
         }
         internal void RaiseOnOLEStartDrag(object sender, _DSpreadEvents_OLEStartDragEvent e)
         {
-            _DSpreadEvents_OLEStartDragEventHandler oLEStartDraghandler = this.h;
-            if ((oLEStartDraghandler != null))
+            _DSpreadEvents_OLEStartDragEventHandler oleStartDragHandler = this.oleStartDragHandler;
+            if ((oleStartDragHandler != null))
             {
-                oLEStartDraghandler(sender, e);
+                oleStartDragHandler(sender, e);
             }
         }
         internal void RaiseOnOLESetData(object sender, _DSpreadEvents_OLESetDataEvent e)
         {
-            _DSpreadEvents_OLESetDataEventHandler oLESetDatahandler = this.i;
-            if ((oLESetDatahandler != null))
+            _DSpreadEvents_OLESetDataEventHandler oleSetDataHandler = this.oleSetDataHandler;
+            if ((oleSetDataHandler != null))
             {
-                oLESetDatahandler(sender, e);
+                oleSetDataHandler(sender, e);
             }
         }
         internal void RaiseOnOLEGiveFeedback(object sender, _DSpreadEvents_OLEGiveFeedbackEvent e)
         {
-            _DSpreadEvents_OLEGiveFeedbackEventHandler oLEGiveFeedbackhandler = this.j;
-            if ((oLEGiveFeedbackhandler != null))
+            _DSpreadEvents_OLEGiveFeedbackEventHandler oleGiveFeedbackHandler = this.oleGiveFeedbackHandler;
+            if ((oleGiveFeedbackHandler != null))
             {
-                oLEGiveFeedbackhandler(sender, e);
+                oleGiveFeedbackHandler(sender, e);
             }
         }
         internal void RaiseOnOLEDragOver(object sender, _DSpreadEvents_OLEDragOverEvent e)
         {
-            _DSpreadEvents_OLEDragOverEventHandler oLEDragOverhandler = this.k;
-            if ((oLEDragOverhandler != null))
+            _DSpreadEvents_OLEDragOverEventHandler oleDragOverHandler = this.oleDragOverHandler;
+            if ((oleDragOverHandler != null))
             {
-                oLEDragOverhandler(sender, e);
+                oleDragOverHandler(sender, e);
             }
         }
         internal void RaiseOnOLEDragDrop(object sender, _DSpreadEvents_OLEDragDropEvent e)
         {
-            _DSpreadEvents_OLEDragDropEventHandler oLEDragDrophandler = this.l;
-            if ((oLEDragDrophandler != null))
+            _DSpreadEvents_OLEDragDropEventHandler oleDragDropHandler = this.oleDragDropHandler;
+            if ((oleDragDropHandler != null))
             {
-                oLEDragDrophandler(sender, e);
+                oleDragDropHandler(sender, e);
             }
         }
         internal void RaiseOnOLECompleteDrag(object sender, _DSpreadEvents_OLECompleteDragEvent e)
         {
-            _DSpreadEvents_OLECompleteDragEventHandler oLECompleteDraghandler = this.m;
-            if ((oLECompleteDraghandler != null))
+            _DSpreadEvents_OLECompleteDragEventHandler oleCompleteDragHandler = this.oleCompleteDragHandler;
+            if ((oleCompleteDragHandler != null))
             {
-                oLECompleteDraghandler(sender, e);
+                oleCompleteDragHandler(sender, e);
             }
         }
         internal void RaiseOnEditChange(object sender, _DSpreadEvents_EditChangeEvent e)
         {
-            _DSpreadEvents_EditChangeEventHandler editChange = this.n;
+            _DSpreadEvents_EditChangeEventHandler editChange = this.editChangeHandler;
             if ((editChange != null))
             {
                 editChange(sender, e);
@@ -76,7 +76,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnTextTipFetch(object sender, _DSpreadEvents_TextTipFetchEvent e)
         {
-            _DSpreadEvents_TextTipFetchEventHandler textTipFetch = this.o;
+            _DSpreadEvents_TextTipFetchEventHandler textTipFetch = this.textTipFetchHandler;
             if ((textTipFetch != null))
             {
                 textTipFetch(sender, e);
@@ -84,7 +84,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnComboSelChange(object sender, _DSpreadEvents_ComboSelChangeEvent e)
         {
-            _DSpreadEvents_ComboSelChangeEventHandler comboSelChange = this.p;
+            _DSpreadEvents_ComboSelChangeEventHandler comboSelChange = this.comboSelChangeHandler;
             if ((comboSelChange != null))
             {
                 comboSelChange(sender, e);
@@ -92,7 +92,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnComboDropDown(object sender, _DSpreadEvents_ComboDropDownEvent e)
         {
-            _DSpreadEvents_ComboDropDownEventHandler comboDropDown = this.q;
+            _DSpreadEvents_ComboDropDownEventHandler comboDropDown = this.comboDropDownHandler;
             if ((comboDropDown != null))
             {
                 comboDropDown(sender, e);
@@ -100,7 +100,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnComboCloseUp(object sender, _DSpreadEvents_ComboCloseUpEvent e)
         {
-            _DSpreadEvents_ComboCloseUpEventHandler comboCloseUp = this.r;
+            _DSpreadEvents_ComboCloseUpEventHandler comboCloseUp = this.comboCloseUpHandler;
             if ((comboCloseUp != null))
             {
                 comboCloseUp(sender, e);
@@ -108,7 +108,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnPrintMsgBox(object sender, _DSpreadEvents_PrintMsgBoxEvent e)
         {
-            _DSpreadEvents_PrintMsgBoxEventHandler printMsgBox = this.s;
+            _DSpreadEvents_PrintMsgBoxEventHandler printMsgBox = this.printMsgBoxHandler;
             if ((printMsgBox != null))
             {
                 printMsgBox(sender, e);
@@ -116,7 +116,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnVirtualClearData(object sender, _DSpreadEvents_VirtualClearDataEvent e)
         {
-            _DSpreadEvents_VirtualClearDataEventHandler virtualClearData = this.t;
+            _DSpreadEvents_VirtualClearDataEventHandler virtualClearData = this.virtualClearDataHandler;
             if ((virtualClearData != null))
             {
                 virtualClearData(sender, e);
@@ -124,7 +124,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnUserFormulaEntered(object sender, _DSpreadEvents_UserFormulaEnteredEvent e)
         {
-            _DSpreadEvents_UserFormulaEnteredEventHandler userFormulaEntered = this.u;
+            _DSpreadEvents_UserFormulaEnteredEventHandler userFormulaEntered = this.userFormulaEnteredHandler;
             if ((userFormulaEntered != null))
             {
                 userFormulaEntered(sender, e);
@@ -132,7 +132,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnTopLeftChange(object sender, _DSpreadEvents_TopLeftChangeEvent e)
         {
-            _DSpreadEvents_TopLeftChangeEventHandler topLeftChange = this.v;
+            _DSpreadEvents_TopLeftChangeEventHandler topLeftChange = this.topLeftChangeHandler;
             if ((topLeftChange != null))
             {
                 topLeftChange(sender, e);
@@ -140,7 +140,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnSelChange(object sender, _DSpreadEvents_SelChangeEvent e)
         {
-            _DSpreadEvents_SelChangeEventHandler selChange = this.w;
+            _DSpreadEvents_SelChangeEventHandler selChange = this.selChangeHandler;
             if ((selChange != null))
             {
                 selChange(sender, e);
@@ -148,7 +148,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnRowHeightChange(object sender, _DSpreadEvents_RowHeightChangeEvent e)
         {
-            _DSpreadEvents_RowHeightChangeEventHandler rowHeightChange = this.z;
+            _DSpreadEvents_RowHeightChangeEventHandler rowHeightChange = this.rowHeightChangeHandler;
             if ((rowHeightChange != null))
             {
                 rowHeightChange(sender, e);
@@ -156,7 +156,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnRightClick(object sender, _DSpreadEvents_RightClickEvent e)
         {
-            _DSpreadEvents_RightClickEventHandler rightClick = this.aa;
+            _DSpreadEvents_RightClickEventHandler rightClick = this.rightClickHandler;
             if ((rightClick != null))
             {
                 rightClick(sender, e);
@@ -164,7 +164,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnQueryData(object sender, _DSpreadEvents_QueryDataEvent e)
         {
-            _DSpreadEvents_QueryDataEventHandler queryData = this.ab;
+            _DSpreadEvents_QueryDataEventHandler queryData = this.queryDataHandler;
             if ((queryData != null))
             {
                 queryData(sender, e);
@@ -172,7 +172,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnQueryAdvance(object sender, _DSpreadEvents_QueryAdvanceEvent e)
         {
-            _DSpreadEvents_QueryAdvanceEventHandler queryAdvance = this.ac;
+            _DSpreadEvents_QueryAdvanceEventHandler queryAdvance = this.queryAdvanceHandler;
             if ((queryAdvance != null))
             {
                 queryAdvance(sender, e);
@@ -180,7 +180,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnPrintAbort(object sender, _DSpreadEvents_PrintAbortEvent e)
         {
-            _DSpreadEvents_PrintAbortEventHandler printAbort = this.ad;
+            _DSpreadEvents_PrintAbortEventHandler printAbort = this.printAbortHandler;
             if ((printAbort != null))
             {
                 printAbort(sender, e);
@@ -188,7 +188,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnLeaveRow(object sender, _DSpreadEvents_LeaveRowEvent e)
         {
-            _DSpreadEvents_LeaveRowEventHandler leaveRow = this.ae;
+            _DSpreadEvents_LeaveRowEventHandler leaveRow = this.leaveRowHandler;
             if ((leaveRow != null))
             {
                 leaveRow(sender, e);
@@ -196,7 +196,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnLeaveCell(object sender, _DSpreadEvents_LeaveCellEvent e)
         {
-            _DSpreadEvents_LeaveCellEventHandler leaveCell = this.af;
+            _DSpreadEvents_LeaveCellEventHandler leaveCell = this.leaveCellHandler;
             if ((leaveCell != null))
             {
                 leaveCell(sender, e);
@@ -204,7 +204,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnEnterRow(object sender, _DSpreadEvents_EnterRowEvent e)
         {
-            _DSpreadEvents_EnterRowEventHandler enterRow = this.ag;
+            _DSpreadEvents_EnterRowEventHandler enterRow = this.enterRowHandler;
             if ((enterRow != null))
             {
                 enterRow(sender, e);
@@ -212,7 +212,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnEditModeEvent(object sender, _DSpreadEvents_EditModeEvent e)
         {
-            _DSpreadEvents_EditModeEventHandler editMode = this.ah;
+            _DSpreadEvents_EditModeEventHandler editMode = this.editModeEventHandler;
             if ((editMode != null))
             {
                 editMode(sender, e);
@@ -220,7 +220,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnEditError(object sender, _DSpreadEvents_EditErrorEvent e)
         {
-            _DSpreadEvents_EditErrorEventHandler editError = this.ai;
+            _DSpreadEvents_EditErrorEventHandler editError = this.editErrorHandler;
             if ((editError != null))
             {
                 editError(sender, e);
@@ -228,7 +228,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnDrawItem(object sender, _DSpreadEvents_DrawItemEvent e)
         {
-            _DSpreadEvents_DrawItemEventHandler drawItem = this.aj;
+            _DSpreadEvents_DrawItemEventHandler drawItem = this.drawItemHandler;
             if ((drawItem != null))
             {
                 drawItem(sender, e);
@@ -236,7 +236,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnDragDropBlock(object sender, _DSpreadEvents_DragDropBlockEvent e)
         {
-            _DSpreadEvents_DragDropBlockEventHandler dragDropBlock = this.ak;
+            _DSpreadEvents_DragDropBlockEventHandler dragDropBlock = this.dragDropBlockHandler;
             if ((dragDropBlock != null))
             {
                 dragDropBlock(sender, e);
@@ -244,7 +244,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnDblClick(object sender, _DSpreadEvents_DblClickEvent e)
         {
-            _DSpreadEvents_DblClickEventHandler dblClick = this.al;
+            _DSpreadEvents_DblClickEventHandler dblClick = this.dblClickHandler;
             if ((dblClick != null))
             {
                 dblClick(sender, e);
@@ -252,7 +252,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnDataFill(object sender, _DSpreadEvents_DataFillEvent e)
         {
-            _DSpreadEvents_DataFillEventHandler dataFill = this.am;
+            _DSpreadEvents_DataFillEventHandler dataFill = this.dataFillHandler;
             if ((dataFill != null))
             {
                 dataFill(sender, e);
@@ -260,7 +260,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnDataColConfig(object sender, _DSpreadEvents_DataColConfigEvent e)
         {
-            _DSpreadEvents_DataColConfigEventHandler dataColConfig = this.an;
+            _DSpreadEvents_DataColConfigEventHandler dataColConfig = this.dataColConfigHandler;
             if ((dataColConfig != null))
             {
                 dataColConfig(sender, e);
@@ -268,7 +268,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnCustomFunction(object sender, _DSpreadEvents_CustomFunctionEvent e)
         {
-            _DSpreadEvents_CustomFunctionEventHandler customFunction = this.ao;
+            _DSpreadEvents_CustomFunctionEventHandler customFunction = this.customFunctionHandler;
             if ((customFunction != null))
             {
                 customFunction(sender, e);
@@ -276,7 +276,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnColWidthChange(object sender, _DSpreadEvents_ColWidthChangeEvent e)
         {
-            _DSpreadEvents_ColWidthChangeEventHandler colWidthChange = this.ap;
+            _DSpreadEvents_ColWidthChangeEventHandler colWidthChange = this.colWidthChangeHandler;
             if ((colWidthChange != null))
             {
                 colWidthChange(sender, e);
@@ -284,7 +284,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnClickEvent(object sender, _DSpreadEvents_ClickEvent e)
         {
-            _DSpreadEvents_ClickEventHandler clickEvent = this.aq;
+            _DSpreadEvents_ClickEventHandler clickEvent = this.clickEventHandler;
             if ((clickEvent != null))
             {
                 clickEvent(sender, e);
@@ -292,7 +292,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnChange(object sender, _DSpreadEvents_ChangeEvent e)
         {
-            _DSpreadEvents_ChangeEventHandler change = this.ar;
+            _DSpreadEvents_ChangeEventHandler change = this.changeHandler;
             if ((change != null))
             {
                 change(sender, e);
@@ -300,7 +300,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnButtonClicked(object sender, _DSpreadEvents_ButtonClickedEvent e)
         {
-            _DSpreadEvents_ButtonClickedEventHandler buttonClicked = this.at;
+            _DSpreadEvents_ButtonClickedEventHandler buttonClicked = this.buttonClickedHandler;
             if ((buttonClicked != null))
             {
                 buttonClicked(sender, e);
@@ -308,7 +308,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnBlockSelected(object sender, _DSpreadEvents_BlockSelectedEvent e)
         {
-            _DSpreadEvents_BlockSelectedEventHandler blockSelected = this.au;
+            _DSpreadEvents_BlockSelectedEventHandler blockSelected = this.blockSelectedHandler;
             if ((blockSelected != null))
             {
                 blockSelected(sender, e);
@@ -316,7 +316,7 @@ namespace AxRalraNo
         }
         internal void RaiseOnAdvance(object sender, _DSpreadEvents_AdvanceEvent e)
         {
-            _DSpreadEvents_AdvanceEventHandler advance = this.av;
+            _DSpreadEvents_AdvanceEventHandler advance = this.advanceHandler;
             if ((advance != null))
             {
                 advance(sender, e);
