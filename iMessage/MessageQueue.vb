@@ -98,8 +98,6 @@ Public Class MessageQueue
             buffer &= Format(lat, "00.000")
 
             buffer &= "," & NS & ","
-            Dim lon3 As Double
-            lat = lon3
             'Do Lon
             lon = APRSlib2.APRSPacketLongDouble
             If lon < 0 Then EW = "W" Else EW = "E"
@@ -155,11 +153,11 @@ Public Class MessageQueue
         With queueSpread
             For I = .MaxRows To 1 Step -1
                 .Row = I
-                .Col = 1
+                .Col = Output_FromCall
                 If .Value = FromCall Then
-                    .Col = 2
+                    .Col = Output_ToCall
                     If .Value = ToCall Then
-                        .Col = 4
+                        .Col = Output_MessageID
                         If .Value = MsgID Then
                             .Row = I
                             .Row2 = I
@@ -821,16 +819,13 @@ Or .APRSPacketMessageType = APRSlib2.MessageType.JobComplete) Then
             If .MaxRows < 1 Then Return False
             For I = 1 To .MaxRows
                 .Row = I
-                .Col = 1
+                .Col = MessageQueue_FromCall
                 If UCase(.Value) = FromCall Then
-                    .Col = 2
+                    .Col = MessageQueue_ToCall
                     If UCase(.Value) = toCall Then
-                        .Col = 6
+                        .Col = Messagequeue_Ack
                         If .Value = mode Then
-                            .Col = 4
-                            Dim timeline As String
-                            timeline = timeline & " " & .Value
-
+                            .Col = MessageQueue_MessageID
                             If UCase(.Value) = MsgID Then
                                 ' Log Item is already in the outgoing queue
                                 Return True
@@ -864,13 +859,13 @@ Or .APRSPacketMessageType = APRSlib2.MessageType.JobComplete) Then
             If .MaxRows < 1 Then Return False
             For I = 1 To .MaxRows
                 .Row = I
-                .Col = 1
+                .Col = MessageQueue_FromCall
                 ' Only check messages from sender
                 If UCase(.Value) = FromCall Then
-                    .Col = 2
+                    .Col = MessageQueue_ToCall
                     ' Only check messages sent to recipient
                     If UCase(.Value) = toCall Then
-                        .Col = 3
+                        .Col = MessageQueue_Message
                         MyCore.aprs_decode(.Value)
                         If JobID = MyCore.APRSPacketMessageJobID Then
                             ' Log Item is already in the outgoing queue
@@ -901,23 +896,23 @@ Or .APRSPacketMessageType = APRSlib2.MessageType.JobComplete) Then
 
             .MaxRows = .MaxRows + 1
             .Row = .MaxRows
-            .Col = 1
+            .Col = MessageQueue_FromCall
             .Value = UCase(FromCall)
-            .Col = 2
+            .Col = MessageQueue_ToCall
             .Value = UCase(toCall)
-            .Col = 3
+            .Col = MessageQueue_Message
             .TypeMaxEditLen = 256
             .Value = MessageLine
-            .Col = 4
+            .Col = MessageQueue_MessageID
             .Value = MsgID
-            .Col = 5
+            .Col = MessageQueue_Expiry
             .Value = Expiry
-            .Col = 8
+            .Col = MessageQueue_SendEvery
             .Value = sendevery
 
-            .Col = 7
+            .Col = MessageQueue_SendAt
             .Value = Now.AddSeconds(InitialOffset)
-            .Col = 6
+            .Col = Messagequeue_Ack
             If Mid(MessageLine, InStr(MessageLine, ":") + 3, 1) = " " Then
                 mode = "ACK"
             End If

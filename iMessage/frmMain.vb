@@ -131,58 +131,58 @@ Public Class frmMain
 
 
     ''' <summary>
-    ''' Row 0 is the header row. The column numbers here are the literals the handlers use, so
-    ''' moving a heading means changing every .Col that refers to it.
+    ''' Row 0 is the header row. The All Jobs columns have no names of their own, so moving one of
+    ''' its headings means changing every .Col that refers to it.
     ''' </summary>
     Private Sub SpreadSheetHeadings()
         With AxvaLiveMessages
             .MaxRows = 0
             .MaxCols = 13
             .Row = 0
-            .Col = 1 : .Value = "From Vehicle"
-            .Col = 2 : .Value = "From User"
-            .Col = 3 : .Value = "To Vehicle"
-            .Col = 4 : .Value = "To User"
-            .Col = 5 : .Value = "Message Type"
-            .Col = 6 : .Value = "Message"
-            .Col = 7 : .Value = "When"
-            .Col = 8 : .Value = "Where - Lat"
-            .Col = 9 : .Value = "Where - Lon"
-            .Col = 10 : .Value = "Open ?"
-            .Col = 11 : .Value = "Action"
-            .Col = 12 : .Value = "MsgSeq"
-            .Col = 13 : .Value = "JobID"
+            .Col = LiveMessages_FromVehicle : .Value = "From Vehicle"
+            .Col = LiveMessages_FromUser : .Value = "From User"
+            .Col = LiveMessages_ToVehicle : .Value = "To Vehicle"
+            .Col = LiveMessages_ToUser : .Value = "To User"
+            .Col = LiveMessages_MessageType : .Value = "Message Type"
+            .Col = LiveMessages_MessageContent : .Value = "Message"
+            .Col = LiveMessages_When : .Value = "When"
+            .Col = LiveMessages_WhereLat : .Value = "Where - Lat"
+            .Col = LiveMessages_WhereLon : .Value = "Where - Lon"
+            .Col = LiveMessages_Open : .Value = "Open ?"
+            .Col = LiveMessages_Action : .Value = "Action"
+            .Col = LiveMessages_MessageSeq : .Value = "MsgSeq"
+            .Col = LiveMessages_MessageJobID : .Value = "JobID"
         End With
         'MessageQueue Columns : 
         With AxvaOutgoingMessageQueue
             .MaxRows = 0
             .MaxCols = 9
             .Row = 0
-            .Col = 1 : .Value = "From Message"
-            .Col = 2 : .Value = "To Message"
-            .Col = 3 : .Value = "Message Text"
-            .Col = 4 : .Value = "ID Sequence"
-            .Col = 5 : .Value = "Expiry Date"
-            .Col = 6 : .Value = "ACK?"
-            .Col = 7 : .Value = "Send At"
-            .Col = 8 : .Value = "Send Every"
-            .Col = 9 : .Value = "Delete"
+            .Col = MessageQueue_FromCall : .Value = "From Message"
+            .Col = MessageQueue_ToCall : .Value = "To Message"
+            .Col = MessageQueue_Message : .Value = "Message Text"
+            .Col = MessageQueue_MessageID : .Value = "ID Sequence"
+            .Col = MessageQueue_Expiry : .Value = "Expiry Date"
+            .Col = MessageQueue_Ack : .Value = "ACK?"
+            .Col = MessageQueue_SendAt : .Value = "Send At"
+            .Col = MessageQueue_SendEvery : .Value = "Send Every"
+            .Col = MessageQueue_Cancel : .Value = "Delete"
         End With
         'JobQueue Columns : 
         With axvaJobQueue
             .MaxRows = 0
             .MaxCols = 10
             .Row = 0
-            .Col = 1 : .Value = "From Message"
-            .Col = 2 : .Value = "To Message"
-            .Col = 3 : .Value = "Message Text"
-            .Col = 4 : .Value = "ID Sequence"
-            .Col = 5 : .Value = "Expiry Date"
-            .Col = 6 : .Value = "ACK?"
-            .Col = 7 : .Value = "Accept"
-            .Col = 8 : .Value = "Decline"
-            .Col = 9 : .Value = "Done"
-            .Col = 10 : .Value = "Action"
+            .Col = JobQueue_FromCall : .Value = "From Message"
+            .Col = JobQueue_ToCall : .Value = "To Message"
+            .Col = JobQueue_Message : .Value = "Message Text"
+            .Col = JobQueue_MessageID : .Value = "ID Sequence"
+            .Col = JobQueue_Expiry : .Value = "Expiry Date"
+            .Col = JobQueue_ack : .Value = "ACK?"
+            .Col = JobQueue_Accept : .Value = "Accept"
+            .Col = JobQueue_Decline : .Value = "Decline"
+            .Col = JobQueue_Done : .Value = "Done"
+            .Col = JobQueue_Action : .Value = "Action"
         End With
         'All Jobs Queue Columns : 
         With AxvaAllJobQueue
@@ -249,13 +249,13 @@ Public Class frmMain
             With AxvaOutgoingMessageQueue
                 For i = .MaxRows To 1 Step -1
                     .Row = i
-                    .Col = 1
+                    .Col = MessageQueue_FromCall
                     If .Value = FromCall Then
-                        .Col = 2
+                        .Col = MessageQueue_ToCall
                         If .Value = ToCall Then
-                            .Col = 4
+                            .Col = MessageQueue_MessageID
                             If .Value = MsgID Then
-                                .Action = 5
+                                .Action = RalraNo.ActionConstants.ActionDeleteRow
                                 .MaxRows = .MaxRows - 1
                             End If
                         End If
@@ -278,14 +278,14 @@ Public Class frmMain
             With AxvaLiveMessages
                 For i = 1 To .MaxRows
                     .Row = i
-                    .Col = 6
+                    .Col = LiveMessages_MessageContent
                     If .Value = MessageText Then
                         If Len(MessageJobID) > 0 Then
-                            .Col = 13
+                            .Col = LiveMessages_MessageJobID
                             If .Value <> MessageJobID Then Continue For
                             Exit Sub
                         Else
-                            .Col = 12
+                            .Col = LiveMessages_MessageSeq
                             If .Value = MessageSeq Then Exit Sub
                         End If
                     End If
@@ -355,7 +355,7 @@ Public Class frmMain
                 ' are kept.
                 For row = 1 To .MaxRows
                     .Row = row
-                    .Col = 4
+                    .Col = JobQueue_MessageID
                     If .Value = MessageID Or .Value = MessageSeq Then GoTo Jobisthere
                 Next row
                 ' New rows in My Job Queue are only for messages addressed to this station.
@@ -376,12 +376,12 @@ Public Class frmMain
                 Else
                     GoTo alljobbit
                 End If
-Jobisthere:     .Col = 1
+Jobisthere:     .Col = JobQueue_FromCall
                 If Len(.Value) = 0 Then
                     .Value = FromCall
                     Dirty = -1
                 End If
-                .Col = 2
+                .Col = JobQueue_ToCall
                 If Len(.Value) = 0 Then
                     .Value = ToCall
                     Dirty = -1
@@ -389,7 +389,7 @@ Jobisthere:     .Col = 1
                 ' When the incoming text is empty or the cell already holds text, MessageText
                 ' takes the stored job text. Accept or complete messages that carry only an ID
                 ' then still show the job in the pop-up.
-                .Col = 3
+                .Col = JobQueue_Message
                 If Len(MessageText) Then
                     If Len(.Value) = 0 Then
                         .Value = MessageText
@@ -400,7 +400,7 @@ Jobisthere:     .Col = 1
                 Else
                     MessageText = .Value
                 End If
-                .Col = 4
+                .Col = JobQueue_MessageID
                 If Len(MessageID) Then
                     If Len(.Value) = 0 Then
                         .Value = MessageID
@@ -414,12 +414,12 @@ Jobisthere:     .Col = 1
                 End If
 
                 'Message QUEUE
-                .Col = 5
+                .Col = JobQueue_Expiry
                 ' The expiry column is blanked on every update.
                 .Value = ""
 
                 'Which MESSAGETYPE is it ? AND Which Columns have to be filled in?
-                .Col = 6
+                .Col = JobQueue_ack
                 ' Column 6 holds the type description that the click handlers compare against to
                 ' decide what a button does. Changing these strings changes the actions offered.
                 If MessageQueue.MessageTypeToDescription(MessageType) = "NULL" Then  'A JOB Has been requested : 
@@ -438,39 +438,39 @@ Jobisthere:     .Col = 1
                 ' axvaJobQueue_ClickEvent. CellType 7 makes a button, and CellType 1 removes it.
                 Select Case MessageType
                     Case APRSlib2.MessageType.JobDecline, APRSlib2.MessageType.JobComplete
-                        .Col = 7
+                        .Col = JobQueue_Accept
                         .CellType = 1
-                        .Col = 9
+                        .Col = JobQueue_Done
                         .CellType = 7
                         .TypeButtonType = 0
                         .TypeButtonText = "Clear"
                         .Text = "Clear"
-                        .Col = 8
+                        .Col = JobQueue_Decline
                         .CellType = 1
                     Case APRSlib2.MessageType.JobAccept, APRSlib2.MessageType.JobAdd
-                        .Col = 7
+                        .Col = JobQueue_Accept
                         .CellType = 7
                         .TypeButtonType = 0
                         .TypeButtonText = "Accept"
-                        .Col = 8
+                        .Col = JobQueue_Decline
                         .CellType = 7
                         .TypeButtonType = 0
                         .TypeButtonText = "Decline"
-                        .Col = 9
+                        .Col = JobQueue_Done
                         .CellType = 7
                         .TypeButtonType = 0
                         .TypeButtonText = "Done"
                     Case APRSlib2.MessageType.P2PMessage, APRSlib2.MessageType.MessageRead
-                        .Col = 7
+                        .Col = JobQueue_Accept
                         .CellType = 7
                         .TypeButtonType = 0
                         .TypeButtonText = "Reply"
-                        .Col = 9
+                        .Col = JobQueue_Done
                         .CellType = 7
                         .TypeButtonType = 0
                         .TypeButtonText = "Delete"
                 End Select
-                .Col = 10
+                .Col = JobQueue_Action
                 .Value = "CLICK HERE"
 
 
@@ -759,7 +759,7 @@ Alljobsbit1:
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' MessageQueue must exist before Login_Click, because AddMessageQueue writes through it.
         Me.MessageQueue = New MessageQueue(AxvaOutgoingMessageQueue)
         GetRegistrySettings()
@@ -772,17 +772,16 @@ Alljobsbit1:
         Login_Click(Nothing, Nothing)
     End Sub
     ''' <summary>
-    ''' Walks the outgoing queue and sends every row that is due. A row is due when column 7 is
-    ''' blank or in the past. Its next send time becomes now plus column 8 seconds. Example:
+    ''' Walks the outgoing queue and sends every row that is due. A row is due when Send At is
+    ''' blank or in the past. Its next send time becomes now plus Send Every seconds. Example:
     ''' SendEvery 60 sent at 10:00:00 is due again at 10:01:00.
     ''' </summary>
     Private Sub Tick_Part3()
         Dim count As Integer
         Dim time As Integer
-        Dim time2 As String
+        Dim AckMode As String
         Dim CallsignDirty As Integer = 0
 
-        Dim FromCall As String
         ' An empty queue returns before the Do loop, which would otherwise run once on row 1.
         If AxvaOutgoingMessageQueue.MaxRows = 0 Then Exit Sub
 
@@ -791,24 +790,22 @@ Alljobsbit1:
                 count = 1
                 Do
                     .Row = count
-                    .Col = 8
-                    ' Column 8 must hold a whole number of seconds.
+                    .Col = MessageQueue_SendEvery
+                    ' Send Every must hold a whole number of seconds.
                     time = CType(.Value, Integer)
-                    .Col = 7
+                    .Col = MessageQueue_SendAt
                     If Len(.Value) = 0 OrElse (CDate(.Value) <= Now()) Then
                         .Value = Now().AddSeconds(time)
-                        .Col = 3
+                        .Col = MessageQueue_Message
                         Send(.Value)
                         CallsignDirty = 1
-                        .Col = 6
-                        time2 = .Value
-                        .Col = 2
-                        FromCall = .Value
+                        .Col = MessageQueue_Ack
+                        AckMode = .Value
                         ' A row with anything in the ACK column is sent once more and then
                         ' deleted.
-                        If Len(time2) Then
+                        If Len(AckMode) Then
                             .Row = count : .Row2 = count
-                            .Action = 5 ' Delete row
+                            .Action = RalraNo.ActionConstants.ActionDeleteRow
                             ' The deleted row's successor moves up into this index, so count steps
                             ' back to revisit it. The loop condition re-reads MaxRows each pass.
                             count = count - 1
@@ -972,7 +969,7 @@ Alljobsbit1:
         AddMessageQueue(MessageLine, 60, 2)
         MessageLine = MessageLib.GenerateMessageLine(myCall, ToCall, APRSlib2.MessageType.UserGetAll, myCall, ToCall, myCall, 0)
         AddMessageQueue(MessageLine, 60, 2)
-        ' e is Nothing when called from Form1_Load or the Login menu item, so those calls show no
+        ' e is Nothing when called from frmMain_Load or the Login menu item, so those calls show no
         ' "Done" box.
         If Not e Is Nothing Then
             MsgBox("Done")
@@ -1024,9 +1021,9 @@ Alljobsbit1:
         With axvaJobQueue
             For a = 1 To .MaxRows
                 .Row = a
-                .Col = 4
+                .Col = JobQueue_MessageID
                 If .Value = JobID Then
-                    .Action = 5 'Delete
+                    .Action = RalraNo.ActionConstants.ActionDeleteRow
                     .MaxRows = .MaxRows - 1
                     Exit For
                 End If
@@ -1037,7 +1034,7 @@ Alljobsbit1:
                 .Row = a
                 .Col = 4
                 If .Value = JobID Then
-                    .Action = 5 'Delete
+                    .Action = RalraNo.ActionConstants.ActionDeleteRow
                     .MaxRows = .MaxRows - 1
                     Exit Sub
                 End If
@@ -1063,7 +1060,7 @@ Alljobsbit1:
             With AxvaLiveMessages
                 While .MaxRows > 0
                     .Row = 1
-                    .Action = 5 ' Delete row
+                    .Action = RalraNo.ActionConstants.ActionDeleteRow
                     .MaxRows = .MaxRows - 1
                 End While
             End With
@@ -1137,9 +1134,9 @@ Alljobsbit1:
             With axvaJobQueue
 
                 .Col = e.col : .Row = e.row
-                .Col = 1 : lclFromCall = .Value
-                .Col = 4 : lclMessageID = .Value() 'identity of the SENDER
-                .Col = 3 : lclMessageText = .Value
+                .Col = JobQueue_FromCall : lclFromCall = .Value
+                .Col = JobQueue_MessageID : lclMessageID = .Value() 'identity of the SENDER
+                .Col = JobQueue_Message : lclMessageText = .Value
 
                 'Set Up The message : 
                 .Col = e.col
@@ -1148,12 +1145,12 @@ Alljobsbit1:
                     ' message or read receipt it fills the P2P tab for a reply. Otherwise it
                     ' queues a JobAccept carrying the job ID and marks the row accepted without
                     ' waiting for an answer.
-                    Case 7
+                    Case JobQueue_Accept
 
-                        .Col = 6 : TypeDescription = .Text
+                        .Col = JobQueue_ack : TypeDescription = .Text
 
                         If TypeDescription = MessageQueue.MessageTypeToDescription(APRSlib2.MessageType.JobComplete) Then
-                            .Col = 6
+                            .Col = JobQueue_ack
                         ElseIf (TypeDescription = MessageQueue.MessageTypeToDescription(APRSlib2.MessageType.MessageRead)) OrElse (TypeDescription = MessageQueue.MessageTypeToDescription(APRSlib2.MessageType.P2PMessage)) Then
                             TextBox10.Text = lclMessageText
                             ComboBox2.Text = lclFromCall
@@ -1162,20 +1159,20 @@ Alljobsbit1:
                             'Send the message : 
                             lclMessage = MessageLib.GenerateMessageLine(myCall, ToCall, iMessage.APRSlib2.MessageType.JobAccept, myCall, lclFromCall, lclMessageID, 0)
                             AddMessageQueue(lclMessage, 60, 2)
-                            .Col = 6 : .Value = MessageQueue.MessageTypeToDescription(APRSlib2.MessageType.JobAccept)
+                            .Col = JobQueue_ack : .Value = MessageQueue.MessageTypeToDescription(APRSlib2.MessageType.JobAccept)
                         End If
 
                     ' Decline removes the row from both grids at once, while the decline message
                     ' is still queued.
-                    Case 8  'Decline
+                    Case JobQueue_Decline  'Decline
 
                         lclMessage = MessageLib.GenerateMessageLine(myCall, ToCall, iMessage.APRSlib2.MessageType.JobDecline, myCall, lclFromCall, lclMessageID, 0)
                         AddMessageQueue(lclMessage, 60, 2)
                         DeleteJobByID(lclMessageID)
 
-                    Case 9  'Done
+                    Case JobQueue_Done  'Done
 
-                        .Col = 6 : TypeDescription = .Text
+                        .Col = JobQueue_ack : TypeDescription = .Text
 
                         ' Finished, declined and P2P rows are only cleared locally. Any other type
                         ' queues a JobComplete and keeps the row.
@@ -1344,7 +1341,7 @@ Alljobsbit1:
 
     Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim MessageLine As String
-        MessageLine = MessageLib.GenerateMessageLine(myCall, ToCall, APRSlib2.MessageType.PositionReport, myCall, ToCall, "2004010319122315052923E3423422S0000000", CType(0, Integer))
+        MessageLine = MessageLib.GenerateMessageLine(myCall, ToCall, APRSlib2.MessageType.PositionReport, myCall, ToCall, "2004010319122315052923E3423422S0000000", 0)
 
         ' 2004 01 03 19 12 23    150529   23E      3423422S        0000000    -> 
 
@@ -1358,11 +1355,11 @@ Alljobsbit1:
     Private Sub AxvaOutgoingMessageQueue_ClickEvent(ByVal sender As Object, ByVal e As AxRalraNo._DSpreadEvents_ClickEvent) Handles AxvaOutgoingMessageQueue.ClickEvent
         ' Column 9 holds the Delete button. The row is removed straight away, and the guard keeps
         ' MaxRows from going below 0.
-        If e.col = 9 Then ' Delete the Element Immediately
+        If e.col = MessageQueue_Cancel Then ' Delete the Element Immediately
             With AxvaOutgoingMessageQueue
                 .Row = e.row
                 .Row2 = e.row
-                .Action = 5 ' Delete row
+                .Action = RalraNo.ActionConstants.ActionDeleteRow
                 If .MaxRows > 0 Then .MaxRows = .MaxRows - 1
             End With
         End If
